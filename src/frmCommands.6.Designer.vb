@@ -1,0 +1,4 @@
+Partial Class frmCommands
+    Inherits System.Windows.Forms.Form
+
+End Class

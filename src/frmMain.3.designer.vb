@@ -1,0 +1,56 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents chkOutput8 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkOutput7 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkOutput6 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkOutput5 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkOutput4 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkOutput3 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkOutput2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkOutput1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkInput6 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkInput5 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkInput4 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkInput3 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkInput2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkInput1 As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtSendRegistrationIndex As System.Windows.Forms.TextBox
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents optIndexOnTheFlyOff As System.Windows.Forms.RadioButton
+    Friend WithEvents optIndexOnTheFlyOn As System.Windows.Forms.RadioButton
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents cmdSendRegistrationIndex As System.Windows.Forms.Button
+    Friend WithEvents cmdSlew2 As System.Windows.Forms.Button
+    Friend WithEvents cmdStopHard3 As System.Windows.Forms.Button
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtSendRelative2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSendNumberOfOutputs As System.Windows.Forms.TextBox
+    Friend WithEvents txtSendStepsBetweenOutputs As System.Windows.Forms.TextBox
+    Friend WithEvents txtSendOutputPosition As System.Windows.Forms.TextBox
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents optOutputOnTheFlyOff As System.Windows.Forms.RadioButton
+    Friend WithEvents optOutputOnTheFlyOn As System.Windows.Forms.RadioButton
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents cmdSendOutputPosition As System.Windows.Forms.Button
+    Friend WithEvents cmdStopHard2 As System.Windows.Forms.Button
+    Friend WithEvents cmdResetPosition As System.Windows.Forms.Button
+    Friend WithEvents cmdSendStepsBetweenOutputs As System.Windows.Forms.Button
+    Friend WithEvents cmdSendNumberOfOutputs As System.Windows.Forms.Button
+    Friend WithEvents cmdSendRelative2 As System.Windows.Forms.Button
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtSendWindow As System.Windows.Forms.TextBox
+    Friend WithEvents txtSendRetries As System.Windows.Forms.TextBox
+End Class
