@@ -8,7 +8,7 @@ Module Communications
     Public Function ReceiveAscii() As String
 
         Dim t As Single
-        t = Timer
+        t = DateAndTime.Timer
         Dim i, ii As Short
         Dim StTmp As String
         If frmMain.SerialPort1.IsOpen = 0 Then
@@ -19,7 +19,7 @@ Module Communications
         While frmMain.SerialPort1.BytesToRead = 0
             ' DoEvents keeps the form responsive while polling for the first byte.
             Application.DoEvents()
-            If Timer - t > 0.5 Then
+            If DateAndTime.Timer - t > 0.5 Then
                 ReceiveAscii = ""
                 ErrorMessage = "ERROR: There is no data in the serial port!"
                 Exit Function

@@ -105,15 +105,15 @@ Module SMC_COMM
         With frmMain.dgView.Columns(0)
             .Width = 50
         End With
-        ' Column 1 is the address and column 2 the raw command. They are kept narrow so that the
-        ' line, description and comment columns fill the grid.
+        ' Column 1 is the address and column 2 the raw command. They get the narrowest width so
+        ' that the line, description and comment columns fill the grid.
         With frmMain.dgView.Columns(1)
-            .Width = 0
+            .Width = .MinimumWidth
             .DefaultCellStyle.Padding = New Padding(3, 0, 0, 0)
         End With
         With frmMain.dgView.Columns(2)
             .DefaultCellStyle.Padding = New Padding(3, 0, 0, 0)
-            .Width = 0
+            .Width = .MinimumWidth
         End With
         With frmMain.dgView.Columns(3)
             .Width = 297

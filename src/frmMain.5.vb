@@ -60,11 +60,11 @@ Partial Public Class frmMain
         cData = dgView.Columns(0)
         cData.Width = 50
         cData = dgView.Columns(1)
-        ' Width 0 hides columns 1 and 2 in the grid. The table needs at least five columns or
-        ' these indexes throw.
-        cData.Width = 0
+        ' Columns 1 and 2 get the narrowest width the grid allows. The table needs at least five
+        ' columns or these indexes throw.
+        cData.Width = cData.MinimumWidth
         cData = dgView.Columns(2)
-        cData.Width = 0
+        cData.Width = cData.MinimumWidth
         cData = dgView.Columns(3)
         cData.Width = 297
         cData = dgView.Columns(4)
@@ -135,9 +135,9 @@ Partial Public Class frmMain
         cData = dgView.Columns(0)
         cData.Width = 50
         cData = dgView.Columns(1)
-        cData.Width = 0
+        cData.Width = cData.MinimumWidth
         cData = dgView.Columns(2)
-        cData.Width = 0
+        cData.Width = cData.MinimumWidth
         cData = dgView.Columns(3)
         cData.Width = 297
         cData = dgView.Columns(4)

@@ -1,0 +1,3 @@
+Public Class frmAxisSelect
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmCommSelect
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmErrorCodes
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmSend
+
+End Class
