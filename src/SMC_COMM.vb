@@ -355,7 +355,11 @@ Module SMC_COMM
         ' "!" marks the row so that UpdateAddress writes its description on the next pass.
         NewRow.Item(3) = "!"
         NewRow.Item(4) = Comment
+        ' Mono's grid takes the first row added to an empty bound table for its new-row line and
+        ' then shows one row too few, so that line is taken away while the row goes in.
+        frmMain.dgView.AllowUserToAddRows = False
         dsProgram.Tables("Program").Rows.Add(NewRow)
+        frmMain.dgView.AllowUserToAddRows = True
     End Sub
     ''' <summary>
     ''' Loads one command into the edit dialog, shows it modally, and writes the result back into
