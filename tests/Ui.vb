@@ -27,6 +27,21 @@ Public Module Ui
         End Get
     End Property
 
+    ''' <summary>The stand-in unit at the other end of the program's serial line.</summary>
+    Public Property Unit As SMC62WIN.StandInUnit
+        Get
+            Return Main.SerialPort1.Unit
+        End Get
+        Set(ByVal value As SMC62WIN.StandInUnit)
+            Main.SerialPort1.Unit = value
+        End Set
+    End Property
+
+    ''' <summary>Clicks a control as a user does: check boxes and options change, then Click runs.</summary>
+    Public Sub Click(ByVal control As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
+    End Sub
+
     ''' <summary>Runs work on the UI thread and passes on what it throws.</summary>
     Public Sub Run(ByVal work As Action)
         If Marshal Is Nothing Then
