@@ -545,4 +545,103 @@ Partial Public Class frmCommands
 
     End Sub
 
+#Region "User Register Commands"
+
+    ''' <summary>
+    ''' Shared by the register options: hides and clears the other values on this tab, then shows
+    ''' this command's fields and brings focus to the first, as the other tabs' options do.
+    ''' </summary>
+    Private Sub SelectRegisterCommand(ByVal current As Byte, ByVal status As String, ByVal ParamArray fields() As Control)
+        DisplayValues(False, current)
+        lblStatusBar.Text = status
+        For Each field As Control In fields
+            If TypeOf field Is TextBox Then field.Visible = True Else field.Enabled = True
+        Next
+        fields(0).Focus()
+    End Sub
+
+    Private Sub optLoadUR1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles optLoadUR1.CheckedChanged
+        If sender.Checked Then SelectRegisterCommand(1, "Load User Register 1 with a value. (0 to 65535)", txtLoadUR1)
+    End Sub
+
+    Private Sub optLoadUR2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles optLoadUR2.CheckedChanged
+        If sender.Checked Then SelectRegisterCommand(2, "Load User Register 2 with a value. (0 to 65535)", txtLoadUR2)
+    End Sub
+
+    Private Sub optLoadUR3_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles optLoadUR3.CheckedChanged
+        If sender.Checked Then SelectRegisterCommand(3, "Load User Register 3 with a value. (0 to 65535)", txtLoadUR3)
+    End Sub
+
+    Private Sub optLoadUR4_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles optLoadUR4.CheckedChanged
+        If sender.Checked Then SelectRegisterCommand(4, "Load User Register 4 with a value. (0 to 65535)", txtLoadUR4)
+    End Sub
+
+    Private Sub optIncUR_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles optIncUR.CheckedChanged
+        If sender.Checked Then SelectRegisterCommand(5, "Increment the chosen User Register by a value. (0 to 65535)", txtIncUR, cbIncUR)
+    End Sub
+
+    Private Sub optDecUR_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles optDecUR.CheckedChanged
+        If sender.Checked Then SelectRegisterCommand(6, "Decrement the chosen User Register by a value. (0 to 65535)", txtDecUR, cbDecUR)
+    End Sub
+
+    Private Sub optUREqual_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles optUREqual.CheckedChanged
+        If sender.Checked Then SelectRegisterCommand(7, "If the first User Register equals the second, execute the next line.", cbUR1Equal, cbUR2Equal)
+    End Sub
+
+    Private Sub optURGreater_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles optURGreater.CheckedChanged
+        If sender.Checked Then SelectRegisterCommand(8, "If the first User Register is greater than the second, execute the next line.", cbUR1Greater, cbUR2Greater)
+    End Sub
+
+    Private Sub optURLess_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles optURLess.CheckedChanged
+        If sender.Checked Then SelectRegisterCommand(9, "If the first User Register is less than the second, execute the next line.", cbUR1Less, cbUR2Less)
+    End Sub
+
+    ''' <summary>
+    ''' Clicking a command's box or combo box checks its option, as on the other tabs.
+    ''' </summary>
+    Private Sub txtLoadUR1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtLoadUR1.Click
+        optLoadUR1.Checked = True
+    End Sub
+
+    Private Sub txtLoadUR2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtLoadUR2.Click
+        optLoadUR2.Checked = True
+    End Sub
+
+    Private Sub txtLoadUR3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtLoadUR3.Click
+        optLoadUR3.Checked = True
+    End Sub
+
+    Private Sub txtLoadUR4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtLoadUR4.Click
+        optLoadUR4.Checked = True
+    End Sub
+
+    Private Sub txtIncUR_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtIncUR.Click, cbIncUR.Click
+        optIncUR.Checked = True
+    End Sub
+
+    Private Sub txtDecUR_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDecUR.Click, cbDecUR.Click
+        optDecUR.Checked = True
+    End Sub
+
+    Private Sub cbUR1Equal_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbUR1Equal.Click, cbUR2Equal.Click
+        optUREqual.Checked = True
+    End Sub
+
+    Private Sub cbUR1Greater_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbUR1Greater.Click, cbUR2Greater.Click
+        optURGreater.Checked = True
+    End Sub
+
+    Private Sub cbUR1Less_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbUR1Less.Click, cbUR2Less.Click
+        optURLess.Checked = True
+    End Sub
+
+    ''' <summary>
+    ''' Same digit-only filter as the other tabs: a single non-digit clears the whole box.
+    ''' </summary>
+    Private Sub txtLoadUR1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtLoadUR1.KeyUp, txtLoadUR2.KeyUp, txtLoadUR3.KeyUp, txtLoadUR4.KeyUp, txtIncUR.KeyUp, txtDecUR.KeyUp
+        If Not System.Text.RegularExpressions.Regex.IsMatch(sender.Text, "^\d*$") Then sender.Text = ""
+    End Sub
+
+#End Region
+
 End Class

@@ -680,4 +680,13 @@ Partial Public Class frmCommands
                 End If
         End Select
     End Sub
+
+    ''' <summary>
+    ''' Closes the dialog with CommandToAdd empty, so a cancelled Add, Insert or Change leaves the
+    ''' program as it was.
+    ''' </summary>
+    Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
+        CommandToAdd = ""
+        Me.Close()
+    End Sub
 End Class

@@ -190,6 +190,28 @@ Partial Public Class frmCommands
         lblStatusBar.Text = "Please choose a command."
     End Sub
 
+    ''' <summary>
+    ''' Each tab's X-Axis option sets xORy and keeps the other tabs' axis options in step, as
+    ''' optRTMXAxis_CheckedChanged does on frmMain.
+    ''' </summary>
+    Private Sub optMCXAxis_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optMCXAxis.CheckedChanged, optITOCXAxis.CheckedChanged, optGFECXAxis.CheckedChanged, optARTXAxis.CheckedChanged, optURCXAxis.CheckedChanged
+        If sender.Checked Then
+            SMC_COMM.xORy = "X"
+            optMCXAxis.Checked = True
+            optITOCXAxis.Checked = True
+            optGFECXAxis.Checked = True
+            optARTXAxis.Checked = True
+            optURCXAxis.Checked = True
+        Else
+            SMC_COMM.xORy = "Y"
+            optMCYAxis.Checked = True
+            optITOCYAxis.Checked = True
+            optGFECYAxis.Checked = True
+            optARTYAxis.Checked = True
+            optURCYAxis.Checked = True
+        End If
+    End Sub
+
 #Region "Motion Commands"
 
     ''' <summary>

@@ -13,6 +13,7 @@ Public Module Ui
     Private ReadOnly Answers As New Queue(Of Action(Of Form))
     Private ReadOnly Handled As New List(Of Form)
     Private Ticker As Windows.Forms.Timer
+    Private AnswerFailure As Exception
     Private Marshal As Control
 
     Public ReadOnly Property Folder As String
@@ -67,6 +68,8 @@ Public Module Ui
                                                  failure = ex
                                              End Try
                                          End Sub))
+        If failure Is Nothing Then failure = AnswerFailure
+        AnswerFailure = Nothing
         If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
@@ -99,23 +102,41 @@ Public Module Ui
     End Function
 
     Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs)
-        Handled.RemoveAll(Function(h) Not h.Visible)
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
             If f.Modal AndAlso f.Visible AndAlso Not Handled.Contains(f) Then
                 Handled.Add(f)
+                AddHandler f.VisibleChanged, AddressOf Forget
                 Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                 If text IsNot Nothing Then
                     Messages.Add(CStr(text.GetValue(f)))
                     Console.WriteLine("message: " & Messages.Last())
                 End If
                 If Answers.Count > 0 Then
-                    Answers.Dequeue()(f)
+                    ' Posted, not run here: a message box the answer opens needs this timer to tick.
+                    Dim reply As Action(Of Form) = Answers.Dequeue()
+                    f.BeginInvoke(New MethodInvoker(Sub()
+                                                        Try
+                                                            reply(f)
+                                                        Catch ex As Exception
+                                                            Console.WriteLine("answer failed: " & ex.ToString())
+                                                            AnswerFailure = ex
+                                                            f.Close()
+                                                        End Try
+                                                    End Sub))
                 Else
-                    f.DialogResult = DialogResult.Cancel
+                    f.Close()
                 End If
                 Return
             End If
         Next
+    End Sub
+
+    ''' <summary>A window that hides again (a dialog shown anew is the same form) waits for a new answer.</summary>
+    Private Sub Forget(ByVal sender As Object, ByVal e As EventArgs)
+        Dim f As Form = CType(sender, Form)
+        If f.Visible Then Return
+        Handled.Remove(f)
+        RemoveHandler f.VisibleChanged, AddressOf Forget
     End Sub
 
     ''' <summary>Waits for the time given while the UI keeps running.</summary>
