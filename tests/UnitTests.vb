@@ -56,8 +56,11 @@ Public Class UnitTests
                    Ui.Unit.Address = "5"
                    Ui.Main.cmdConnect.PerformClick()
                    Assert.True(SMC_COMM.Connected)
+                   Ui.Main.mnuSelectAxis.PerformClick()
+                   dialog = SMC62WIN.My.MyProject.Forms.frmAxisSelect
+                   dialog.txtAxis.Text = "0"
+                   dialog.cmdOK.PerformClick()
                End Sub)
-        Ui.ResetConfig()
     End Sub
 
     <Fact>
@@ -81,8 +84,12 @@ Public Class UnitTests
                    dialog.cboPort.Text = "COM2"
                    dialog.cmdCancel.PerformClick()
                    Assert.Equal("COM7", CStr(dsConfig.Tables("Config").Rows(0).Item(2)))
+                   Ui.Main.mnuCommSettings.PerformClick()
+                   dialog = SMC62WIN.My.MyProject.Forms.frmCommSelect
+                   dialog.cboPort.Text = "COM1"
+                   dialog.cboBaudRate.SelectedItem = "38400"
+                   dialog.cmdOK.PerformClick()
                End Sub)
-        Ui.ResetConfig()
     End Sub
 
     <Fact>
