@@ -130,8 +130,9 @@ Public Class StandInUnit
                 End If
             Case "A", "B", "M", "J", "Z", "T", "C", "D", "^", "(", "'", ";", ":", "/", "[", "]", "{", "}"
                 Settings(axis & Left(command, 1)) = value
-            Case "S", ".", ",", "F"
-                ' Slew and the stops: the stand-in has no motion in progress to start or end.
+            Case "S", ".", ",", "F", "Q"
+                ' Slew, the stops and a Q outside storing: the stand-in has no motion in progress
+                ' to start or end.
             Case Else
                 If Not running Then
                     ErrorCode(axis) = 1

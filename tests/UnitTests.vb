@@ -5,7 +5,7 @@ Imports SMC62WIN
 Public Class UnitTests
 
     ''' <summary>Starts connected to a fresh unit at address 0 on the Real Time Motion tab, axis X.</summary>
-    Private Shared Sub Connected()
+    Friend Shared Sub Connected()
         Ui.Start()
         Ui.Run(Sub()
                    Ui.Unit = New StandInUnit
