@@ -5,7 +5,7 @@ Imports Mono.Data.Sqlite
 ''' <summary>
 ''' Runs the program's forms on one UI thread for the whole test run (default instances belong to
 ''' the thread that made them), and answers the modal windows they open: each modal window takes
-''' the next queued answer, and one with none left is closed with Cancel. Message box texts are
+''' the next queued answer, and one with none left is closed. Message box texts are
 ''' kept in Messages.
 ''' </summary>
 Public Module Ui
