@@ -387,6 +387,9 @@ Module SMC_COMM
         If System.Text.RegularExpressions.Regex.IsMatch(Mid(Command, 1, 1), "^[&, ), L, Q, W, >, <, =, d, g, i, u, ?]{1}") Or System.Text.RegularExpressions.Regex.IsMatch(dsProgram.Tables("Program").Rows(SelectedRow).Item(3).ToString, "^Goto") Then
             Command = "X" & Command
         End If
+        ' The page shown last is hidden before a tab is chosen: a tab chosen while the dialog has
+        ' no window is shown when it opens, but Mono leaves the page shown last on top of it.
+        frmCommands.TabControl1.SelectedTab.Hide()
         Dim Filter As String = Mid(Command, 2, 1)
         Select Case Filter
             Case "A"
@@ -447,7 +450,7 @@ Module SMC_COMM
                     Else
                         frmCommands.txtComment.Text = Comment
                         frmCommands.TabControl1.SelectedIndex = 0
-                        frmCommands.txtGoRelative.Text = (GetParameter(Left(Command, Len(Command) - 4)))
+                        frmCommands.txtGoRelative.Text = (GetParameter(Left(Command, Len(Command) - 5)))
                         frmCommands.optGoRelative.Checked = True
                     End If
                 Else
@@ -464,14 +467,14 @@ Module SMC_COMM
                     End If
                 End If
             Case "P"
-                If Mid(Command, 3, 1) = "@" Then
+                If Mid(Command, 4, 1) = "@" Then
                     frmCommands.txtComment3.Text = Comment
                     frmCommands.TabControl1.SelectedIndex = 3
                     frmCommands.optSetAnalogPosition.Checked = True
                 Else
                     frmCommands.txtComment.Text = Comment
                     frmCommands.TabControl1.SelectedIndex = 0
-                    frmCommands.txtGoAbsolute.Text = (GetParameter(Left(Command, Len(Command) - 4)))
+                    frmCommands.txtGoAbsolute.Text = (GetParameter(Left(Command, Len(Command) - 5)))
                     frmCommands.optGoAbsolute.Checked = True
                 End If
             Case "Z"
@@ -994,10 +997,10 @@ Module SMC_COMM
                             ' together in one row. Left drops the go suffix before the value is
                             ' read.
                             If Right(dsProgram.Tables("Program").Rows(looper).Item(2), 1) = "G" Then
-                                If Mid(dsProgram.Tables("Program").Rows(looper).Item(2), 3, 1) = "@" Then
+                                If Mid(dsProgram.Tables("Program").Rows(looper).Item(2), 4, 1) = "@" Then
                                     dsProgram.Tables("Program").Rows(looper).Item(3) = ProgramString & " axis >> Go relative thumbwheel index"
                                 Else
-                                    dsProgram.Tables("Program").Rows(looper).Item(3) = ProgramString & " axis >> Go relative " + GetParameter(Left(dsProgram.Tables("Program").Rows(looper).Item(2), Len(dsProgram.Tables("Program").Rows(looper).Item(2)) - 4)) + " steps"
+                                    dsProgram.Tables("Program").Rows(looper).Item(3) = ProgramString & " axis >> Go relative " + GetParameter(Left(dsProgram.Tables("Program").Rows(looper).Item(2), Len(dsProgram.Tables("Program").Rows(looper).Item(2)) - 5)) + " steps"
                                 End If
                             ElseIf Len(dsProgram.Tables("Program").Rows(looper).Item(2)) = "1" Then
                                 dsProgram.Tables("Program").Rows(looper).Item(3) = ProgramString & " axis >> Registration index=Thumbwheel"
@@ -1011,10 +1014,10 @@ Module SMC_COMM
                                 dsProgram.Tables("Program").Rows(looper).Item(3) = ProgramString & " axis >> Set Output " + GetParameter(dsProgram.Tables("Program").Rows(looper).Item(2))
                             End If
                         ElseIf AxisHolder = "P" Then
-                            If Mid(dsProgram.Tables("Program").Rows(looper).Item(2), 3, 1) = "@" Then
+                            If Mid(dsProgram.Tables("Program").Rows(looper).Item(2), 4, 1) = "@" Then
                                 dsProgram.Tables("Program").Rows(looper).Item(3) = ProgramString & " axis >> Go to position from analog input"
                             Else
-                                dsProgram.Tables("Program").Rows(looper).Item(3) = ProgramString & " axis >> Go to position " + GetParameter(Left(dsProgram.Tables("Program").Rows(looper).Item(2), Len(dsProgram.Tables("Program").Rows(looper).Item(2)) - 4))
+                                dsProgram.Tables("Program").Rows(looper).Item(3) = ProgramString & " axis >> Go to position " + GetParameter(Left(dsProgram.Tables("Program").Rows(looper).Item(2), Len(dsProgram.Tables("Program").Rows(looper).Item(2)) - 5))
                             End If
                         ElseIf AxisHolder = "Q" Then
                             dsProgram.Tables("Program").Rows(looper).Item(3) = "End of program"

@@ -167,6 +167,7 @@ Err_Handler:
         Else
             MsgBox("Open program file error: " & Err.Description)
         End If
+        conProgram.Close()
 
     End Sub
 

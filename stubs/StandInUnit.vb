@@ -11,6 +11,9 @@ Public Class StandInUnit
     Public Address As String = "0"
     ''' <summary>The input register (bits 1 to 6); only a test sets it.</summary>
     Public Inputs As Integer
+    ''' <summary>The analog input level (0 to 255) and the thumbwheel value; only a test sets them.</summary>
+    Public Analog As Integer
+    Public Thumbwheel As Integer
     ''' <summary>The stored program lines, each with its axis letter first.</summary>
     Public ReadOnly Program As New List(Of String)
     Public Autostart As Boolean
@@ -110,8 +113,11 @@ Public Class StandInUnit
             Case "U"
                 Autostart = (value = "1")
             Case "N", "P"
-                Settings(axis & Left(command, 1)) = value
+                ' Bare, N takes the thumbwheel and P the analog input between the { and } limits.
+                Settings(axis & Left(command, 1)) = If(value <> "", value, If(command = "N", CStr(Thumbwheel), FromAnalog(axis, "{", "}")))
                 Pending(axis) = Left(command, 1)
+            Case "M"
+                Settings(axis & "M") = If(value <> "", value, FromAnalog(axis, "[", "]"))
             Case "G"
                 Move(axis)
             Case "+", "-"
@@ -128,7 +134,7 @@ Public Class StandInUnit
                 Else
                     Settings(axis & Left(command, 2)) = Mid(command, 3)
                 End If
-            Case "A", "B", "M", "J", "Z", "T", "C", "D", "^", "(", "'", ";", ":", "/", "[", "]", "{", "}"
+            Case "A", "B", "J", "Z", "T", "C", "D", "^", "(", "'", ";", ":", "/", "[", "]", "{", "}"
                 Settings(axis & Left(command, 1)) = value
             Case "S", ".", ",", "F", "Q"
                 ' Slew, the stops and a Q outside storing: the stand-in has no motion in progress
@@ -142,6 +148,12 @@ Public Class StandInUnit
         End Select
         If Left(command, 1) <> "V" Then Refused = False
     End Sub
+
+    ''' <summary>The analog input level scaled between the lower and upper limits set with the given letters.</summary>
+    Private Function FromAnalog(ByVal axis As String, ByVal lower As String, ByVal upper As String) As String
+        Dim low As Long = CLng(Val(Setting(axis, lower)))
+        Return CStr(low + (CLng(Val(Setting(axis, upper))) - low) * Analog \ 255)
+    End Function
 
     ''' <summary>
     ''' G moves by the pending index (N) in the set direction, or to the pending position (P);

@@ -26,6 +26,20 @@ Public Class EditTests
         Return dsProgram.Tables("Program").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(2))).ToArray()
     End Function
 
+    Private Shared Function Descendants(ByVal parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(Descendants(c)))
+    End Function
+
+    ''' <summary>
+    ''' What the dialog shows: the pages that can be seen, then on the chosen tab the checked
+    ''' command option and each box that shows a value.
+    ''' </summary>
+    Private Shared Function Shown(ByVal dialog As frmCommands) As String
+        Dim seen = Enumerable.Range(0, dialog.TabControl1.TabCount).Where(Function(i) dialog.TabControl1.TabPages(i).Visible)
+        Dim chosen = Descendants(dialog.TabControl1.SelectedTab).Where(Function(c) c.Visible AndAlso If(TypeOf c Is RadioButton, CType(c, RadioButton).Checked AndAlso Not c.Name.Contains("Axis"), TypeOf c Is TextBox AndAlso c.Text.Trim() <> ""))
+        Return String.Join(",", seen) & " " & String.Join(" ", chosen.Select(Function(c) c.Name & If(TypeOf c Is TextBox, "=" & c.Text, "")))
+    End Function
+
     Private Shared Sub SelectRow(ByVal index As Integer)
         Ui.Main.dgView.ClearSelection()
         Ui.Main.dgView.Rows(index).Selected = True
@@ -146,6 +160,32 @@ Public Class EditTests
                    Assert.Equal("4500True", shown)
                    Assert.Equal({"XA4000", "XN500" & vbCr & "@0XG", "W100", "Q", "g1500"}, Commands())
                    Assert.Equal("X axis >> Acceleration=4000 steps/(sec²)", dsProgram.Tables("Program").Rows(0)(3))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ChangeOpensEachRowOnItsOwnPageWithItsValue()
+        Ui.Start()
+        Ui.Run(Sub()
+                   NeedToSave = False
+                   Ui.Main.cmdNew.PerformClick()
+                   For Each reply In {Command(0, "optGoRelative", "txtGoRelative=500"), Command(0, "optGoAbsolute", "txtGoAbsolute=-300"), Command(2, "optSetThumbwheel"), Command(3, "optSetAnalogPosition"), Command(1, "optOutputBit", "txtOutputNumber=5", "txtOutputValue=1"), Command(4, "optLoadUR2", "txtLoadUR2=7")}
+                       Ui.Answer(reply)
+                       Ui.Main.cmdAdd.PerformClick()
+                   Next
+                   Dim before() As String = Commands()
+                   Assert.Equal({"X axis >> Go relative 500 steps", "X axis >> Go to position -300", "X axis >> Go relative thumbwheel index", "X axis >> Go to position from analog input"}, dsProgram.Tables("Program").Rows.Cast(Of DataRow).Take(4).Select(Function(r) CStr(r(3))))
+                   Dim seen As New List(Of String)
+                   For row As Integer = 0 To 5
+                       SelectRow(row)
+                       Ui.Answer(Sub(f)
+                                     seen.Add(Shown(CType(f, frmCommands)))
+                                     CType(f, frmCommands).cmdOK.PerformClick()
+                                 End Sub)
+                       Ui.Main.cmdChange.PerformClick()
+                   Next
+                   Assert.Equal({"0 txtGoRelative=500 optGoRelative", "0 txtGoAbsolute=-300 optGoAbsolute", "2 optSetThumbwheel", "3 optSetAnalogPosition", "1 txtOutputValue=1 txtOutputNumber=5 optOutputBit", "4 txtLoadUR2=7 optLoadUR2"}, seen)
+                   Assert.Equal(before, Commands())
                End Sub)
     End Sub
 

@@ -86,6 +86,9 @@ Public Class FileTests
                    Assert.Equal({"2", "6", "XN500" & vbCr & "@0XG"}, {saved.Rows(1)(0), saved.Rows(1)(1), saved.Rows(1)(2)})
 
                    Ui.Main.cmdNew.PerformClick()
+                   Ui.Answer(Ui.Choose(Ui.Main.openFD, IO.Path.Combine(Ui.Folder, "config1.smc")))
+                   Ui.Main.mnuOpenProgram.PerformClick()
+                   Assert.StartsWith("Open program file error: ", Assert.Single(Ui.Messages))
                    Ui.Answer(Ui.Choose(Ui.Main.openFD, path))
                    Ui.Main.mnuOpenProgram.PerformClick()
                    Dim rows As DataRowCollection = dsProgram.Tables("Program").Rows
@@ -93,6 +96,8 @@ Public Class FileTests
                    Assert.Equal({"4", "21", "Q", "End of program"}, {rows(3)(0), rows(3)(1), rows(3)(2), rows(3)(3)})
                    Assert.Equal("Memory: 24 of 2046 bytes used.", Ui.Main.lblBytesUsed.Text)
                    Assert.Equal(path, Ui.Main.lblCurrentFile.Text)
+                   Ui.Main.mnuNewProgram.PerformClick()
+                   Assert.Equal(0, dsProgram.Tables("Program").Rows.Count)
                End Sub)
     End Sub
 

@@ -237,7 +237,10 @@ Public Class UnitTests
                    main.cmdAnalogPositionLow.PerformClick()
                    main.txtAnalogPositionHigh.Text = "900"
                    main.cmdAnalogPositionHigh.PerformClick()
+                   Ui.Unit.Analog = 51
+                   Ui.Unit.Thumbwheel = 25
                    main.cmdSetAnalogSpeed.PerformClick()
+                   Assert.Equal("Analog Speed: 480" & vbCr, main.lblAnalogSpeed.Text)
                    main.cmdSetAnalogPosition.PerformClick()
                    main.cmdThumbwheelIndex.PerformClick()
                    main.optCCW1.PerformClick()
@@ -250,6 +253,9 @@ Public Class UnitTests
                    main.TabControl1.SelectedIndex = 2
                    Assert.True(main.optAnalogSpeedOn.Checked AndAlso main.optAnalogPositionOn.Checked AndAlso main.optThumbwheelOn.Checked AndAlso main.optCCW1.Checked)
                    Assert.Equal({"100", "2000", "10", "900"}, {main.txtAnalogSpeedLow.Text, main.txtAnalogSpeedHigh.Text, main.txtAnalogPositionLow.Text, main.txtAnalogPositionHigh.Text})
+                   Assert.Equal({"Analog Position: 163" & vbCr, "Thumbwheel Index: 25" & vbCr}, {main.lblAnalogPosition.Text, main.lblThumbwheelIndex.Text})
+                   main.TabControl1.SelectedIndex = 0
+                   Assert.Equal("480", main.txtSendMax.Text)
                End Sub)
     End Sub
 
