@@ -444,7 +444,7 @@ Module SMC_COMM
             Case "N"
                 If Right(Command, 1) = "G" Then
                     If Mid(Command, 4, 1) = "@" Then
-                        frmCommands.txtComment3.Text = Comment
+                        frmCommands.txtComment2.Text = Comment
                         frmCommands.TabControl1.SelectedIndex = 2
                         frmCommands.optSetThumbwheel.Checked = True
                     Else
@@ -648,11 +648,11 @@ Module SMC_COMM
                 End If
             Case "/"
                 If Mid(Command, 3, 1) = "0" Then
-                    frmCommands.txtComment3.Text = Comment
+                    frmCommands.txtComment2.Text = Comment
                     frmCommands.TabControl1.SelectedIndex = 2
                     frmCommands.optThumbwheelOff.Checked = True
                 Else
-                    frmCommands.txtComment3.Text = Comment
+                    frmCommands.txtComment2.Text = Comment
                     frmCommands.TabControl1.SelectedIndex = 2
                     frmCommands.optThumbwheelOn.Checked = True
                 End If

@@ -169,7 +169,7 @@ Public Class EditTests
         Ui.Run(Sub()
                    NeedToSave = False
                    Ui.Main.cmdNew.PerformClick()
-                   For Each reply In {Command(0, "optGoRelative", "txtGoRelative=500"), Command(0, "optGoAbsolute", "txtGoAbsolute=-300"), Command(2, "optSetThumbwheel"), Command(3, "optSetAnalogPosition"), Command(1, "optOutputBit", "txtOutputNumber=5", "txtOutputValue=1"), Command(4, "optLoadUR2", "txtLoadUR2=7")}
+                   For Each reply In {Command(0, "optGoRelative", "txtGoRelative=500"), Command(0, "optGoAbsolute", "txtGoAbsolute=-300"), Command(2, "optSetThumbwheel", "txtComment2=wheel"), Command(3, "optSetAnalogPosition"), Command(1, "optOutputBit", "txtOutputNumber=5", "txtOutputValue=1"), Command(4, "optLoadUR2", "txtLoadUR2=7")}
                        Ui.Answer(reply)
                        Ui.Main.cmdAdd.PerformClick()
                    Next
@@ -184,8 +184,9 @@ Public Class EditTests
                                  End Sub)
                        Ui.Main.cmdChange.PerformClick()
                    Next
-                   Assert.Equal({"0 txtGoRelative=500 optGoRelative", "0 txtGoAbsolute=-300 optGoAbsolute", "2 optSetThumbwheel", "3 optSetAnalogPosition", "1 txtOutputValue=1 txtOutputNumber=5 optOutputBit", "4 txtLoadUR2=7 optLoadUR2"}, seen)
+                   Assert.Equal({"0 txtGoRelative=500 optGoRelative", "0 txtGoAbsolute=-300 optGoAbsolute", "2 txtComment2=wheel optSetThumbwheel", "3 optSetAnalogPosition", "1 txtOutputValue=1 txtOutputNumber=5 optOutputBit", "4 txtLoadUR2=7 optLoadUR2"}, seen)
                    Assert.Equal(before, Commands())
+                   Assert.Equal("wheel", dsProgram.Tables("Program").Rows(2)(4))
                End Sub)
     End Sub
 
