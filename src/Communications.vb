@@ -19,6 +19,8 @@ Module Communications
         While frmMain.SerialPort1.BytesToRead = 0
             ' DoEvents keeps the form responsive while polling for the first byte.
             Application.DoEvents()
+            ' Timer starts again from 0 at midnight, so the start moves back a day with it.
+            If DateAndTime.Timer < t - 1 Then t = t - 86400
             If DateAndTime.Timer - t > 0.5 Then
                 ReceiveAscii = ""
                 ErrorMessage = "ERROR: There is no data in the serial port!"

@@ -454,7 +454,7 @@ Module SMC_COMM
                         frmCommands.optGoRelative.Checked = True
                     End If
                 Else
-                    If Len(Command) = 1 Then
+                    If Len(Command) = 2 Then
                         frmCommands.txtRegistrationIndex.Text = "ThmbWhl"
                         frmCommands.txtComment3.Text = Comment
                         frmCommands.TabControl1.SelectedIndex = 3
@@ -865,7 +865,7 @@ Module SMC_COMM
                     ' This runs only while reformat is on. It drops the axis letter from commands
                     ' that do not belong to an axis. Example: "XLADD120" becomes "LADD120" and
                     ' "XW100" becomes "W100".
-                    If reformat And Regex.IsMatch(Mid(dsProgram.Tables("Program").Rows(looper).Item(2), 2, 1), "^[&, ), L, Q, W, >, <, X, =, d, g, i, u, ?]{1}") Then
+                    If reformat And Regex.IsMatch(Mid(dsProgram.Tables("Program").Rows(looper).Item(2), 2, 1), "^[&)LQW><X=dgiu?]{1}") Then
                         dsProgram.Tables("Program").Rows(looper).Item(2) = Mid(dsProgram.Tables("Program").Rows(looper).Item(2), 2, Len(dsProgram.Tables("Program").Rows(looper).Item(2)))
                     End If
                     Dim TempString As String = dsProgram.Tables("Program").Rows(looper).Item(2)
@@ -1002,7 +1002,7 @@ Module SMC_COMM
                                 Else
                                     dsProgram.Tables("Program").Rows(looper).Item(3) = ProgramString & " axis >> Go relative " + GetParameter(Left(dsProgram.Tables("Program").Rows(looper).Item(2), Len(dsProgram.Tables("Program").Rows(looper).Item(2)) - 5)) + " steps"
                                 End If
-                            ElseIf Len(dsProgram.Tables("Program").Rows(looper).Item(2)) = "1" Then
+                            ElseIf Len(dsProgram.Tables("Program").Rows(looper).Item(2)) = "2" Then
                                 dsProgram.Tables("Program").Rows(looper).Item(3) = ProgramString & " axis >> Registration index=Thumbwheel"
                             Else
                                 dsProgram.Tables("Program").Rows(looper).Item(3) = ProgramString & " axis >> Registration index=" + GetParameter(dsProgram.Tables("Program").Rows(looper).Item(2)) + " steps"
@@ -1208,14 +1208,15 @@ Module SMC_COMM
                 End If
             ElseIf Temp = "N" Then
                 ' An index with its go command costs 9 bytes, the thumbwheel form with "@" at
-                ' position 4 costs 6, and a bare index costs 6.
+                ' position 4 costs 6, the thumbwheel registration index (axis and N) 3, and an index
+                ' with a value 6.
                 If Right(dsProgram.Tables("Program").Rows(LineNumber).Item(2), 1) = "G" Then
                     If Mid(dsProgram.Tables("Program").Rows(LineNumber).Item(2), 4, 1) = "@" Then
                         TotalBytes = 6
                     Else
                         TotalBytes = 9
                     End If
-                ElseIf Len(dsProgram.Tables("Program").Rows(LineNumber).Item(2)) = "1" Then
+                ElseIf Len(dsProgram.Tables("Program").Rows(LineNumber).Item(2)) = "2" Then
                     TotalBytes = 3
                 Else
                     TotalBytes = 6
@@ -1223,7 +1224,7 @@ Module SMC_COMM
             ElseIf Temp = "L" Then
                 TotalBytes = 0
             ElseIf Temp = "M" Then
-                If Len(dsProgram.Tables("Program").Rows(LineNumber).Item(2)) = "1" Then
+                If Len(dsProgram.Tables("Program").Rows(LineNumber).Item(2)) = "2" Then
                     TotalBytes = 3
                 Else
                     TotalBytes = 5
@@ -1376,6 +1377,8 @@ Module SMC_COMM
         Do While DateAndTime.Timer - StartTime < x
             ' Yield to other programs.  Otherwise processor gets choked 
             Application.DoEvents()
+            ' Timer starts again from 0 at midnight, so the start moves back a day with it.
+            If DateAndTime.Timer < StartTime - 1 Then StartTime = StartTime - 86400
         Loop
     End Sub
 End Module

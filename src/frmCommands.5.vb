@@ -545,9 +545,9 @@ Partial Public Class frmCommands
                 If optLoadUR1.Checked Then
                     d = Int(Val(txtLoadUR1.Text))
 
-                    ' The command below is built from the text box, not from d. Text that
-                    ' evaluates to 0 is rewritten to "0" so the command still carries a value. For
-                    ' example, blank, non-numeric or "0.4" text gives "g10" instead of "g1".
+                    ' The command below is built from d, the whole number checked here. Text that
+                    ' evaluates to 0 is also rewritten to "0" in the box. For example, blank,
+                    ' non-numeric or "0.4" text gives "g10".
                     If d = 0 Then
                         txtLoadUR1.Text = "0"
                     End If
@@ -558,7 +558,7 @@ Partial Public Class frmCommands
                         Exit Select
                     End If
 
-                    CommandToAdd = "g1" & txtLoadUR1.Text
+                    CommandToAdd = "g1" & d
                     Me.Close()
                 ElseIf optLoadUR2.Checked Then
                     d = Int(Val(txtLoadUR2.Text))
@@ -572,7 +572,7 @@ Partial Public Class frmCommands
                         Exit Select
                     End If
 
-                    CommandToAdd = "g2" & txtLoadUR2.Text
+                    CommandToAdd = "g2" & d
                     Me.Close()
                 ElseIf optLoadUR3.Checked Then
                     d = Int(Val(txtLoadUR3.Text))
@@ -586,7 +586,7 @@ Partial Public Class frmCommands
                         Exit Select
                     End If
 
-                    CommandToAdd = "g3" & txtLoadUR3.Text
+                    CommandToAdd = "g3" & d
                     Me.Close()
                 ElseIf optLoadUR4.Checked Then
                     d = Int(Val(txtLoadUR4.Text))
@@ -600,7 +600,7 @@ Partial Public Class frmCommands
                         Exit Select
                     End If
 
-                    CommandToAdd = "g4" & txtLoadUR4.Text
+                    CommandToAdd = "g4" & d
                     Me.Close()
                 ElseIf optDecUR.Checked Then
                     d = Int(Val(txtDecUR.Text))
@@ -625,7 +625,7 @@ Partial Public Class frmCommands
                     ' then joined with no separator, so an item reading "3" with amount 10 gives
                     ' "d310".
                     d = CDbl(Int(cbDecUR.SelectedItem.ToString()))
-                    CommandToAdd = "d" & d.ToString & txtDecUR.Text
+                    CommandToAdd = "d" & d.ToString & Int(Val(txtDecUR.Text))
                     Me.Close()
 
                 ElseIf optIncUR.Checked Then
@@ -646,7 +646,7 @@ Partial Public Class frmCommands
                     End If
 
                     d = CDbl(Int(cbIncUR.SelectedItem.ToString()))
-                    CommandToAdd = "i" & d.ToString & txtIncUR.Text
+                    CommandToAdd = "i" & d.ToString & Int(Val(txtIncUR.Text))
                     Me.Close()
 
                 ElseIf optURGreater.Checked Then

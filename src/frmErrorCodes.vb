@@ -20,8 +20,8 @@ Public Class frmErrorCodes
         Temp = ReceiveAscii()
         ' Parsed as cmdVerifyParameters_Click parses it: "X12 Y34" and a closing character give
         ' "12" and "34".
-        lblErrorX.Text = "Error Code X: " & Mid(Temp, 2, Temp.IndexOf("Y") - 2)
-        lblErrorY.Text = "Error Code Y: " & Mid(Temp, Temp.IndexOf("Y") + 2, Len(Temp) - Temp.IndexOf("Y") - 2)
+        lblErrorX.Text = "Error Code X: " & Mid(Temp, 2, Math.Max(Temp.IndexOf("Y") - 2, 0))
+        lblErrorY.Text = "Error Code Y: " & Mid(Temp, Temp.IndexOf("Y") + 2, Math.Max(Len(Temp) - Temp.IndexOf("Y") - 2, 0))
     End Sub
 
     Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click

@@ -217,6 +217,9 @@ Partial Public Class frmMain
                 cmdThumbwheelIndex.TabStop = False
                 cmdStopHard5.TabStop = False
                 cmdVerifyParameters2.TabStop = False
+                optCW1.TabStop = False
+                optCCW1.TabStop = False
+                cmdSlew1.TabStop = False
                 cmdAdd.TabStop = False
                 cmdChange.TabStop = False
                 cmdInsert.TabStop = False
@@ -315,6 +318,9 @@ Partial Public Class frmMain
                 cmdThumbwheelIndex.TabStop = True
                 cmdStopHard5.TabStop = True
                 cmdVerifyParameters2.TabStop = True
+                optCW1.TabStop = True
+                optCCW1.TabStop = True
+                cmdSlew1.TabStop = True
                 cmdAdd.TabStop = False
                 cmdChange.TabStop = False
                 cmdInsert.TabStop = False
@@ -566,25 +572,24 @@ Partial Public Class frmMain
         ' and "Y" is at index 4. A becomes 2, so Mid(UC, 2, 2) gives "05". That skips the first
         ' character and the space before "Y". PreviousA becomes 6, so Mid(RED, 6, 8 - 6) gives
         ' "09", and the last character of the reply is left out. A reply with no "Y" gives A = -3,
-        ' and Mid raises an exception on the negative length.
+        ' which is taken as length 0, so the X code is empty.
         PreviousA = UC.IndexOf("Y") + 2
         A = UC.IndexOf("Y") - 2
         D = Len(UC)
-        UC = Mid(UC, 2, A)
+        UC = Mid(UC, 2, Math.Max(A, 0))
         lblErrorX.Text = lblErrorX.Text & UC
 
         ' The Y code starts two characters after "Y" and stops one character short of the end of
         ' the reply.
-        RED = Mid(RED, PreviousA, Len(RED) - PreviousA)
+        RED = Mid(RED, PreviousA, Math.Max(Len(RED) - PreviousA, 0))
         lblErrorY.Text = lblErrorY.Text & RED
 
         'Determine Sensor Inputs
         SerialPort1.Write("@" & SMC_COMM.Axis & SMC_COMM.xORy & "IR" & vbCr)
         Call Pause(0.05)               'give the unit time to respond
-        UC = ReceiveAscii()     'Receive data into buffer
+        UC = Val(ReceiveAscii())     'Receive data into buffer
 
-        ' UC is a String, and with Option Strict Off it is converted to a number for each
-        ' comparison and subtraction, so a non-numeric reply raises a cast exception. Each step
+        ' UC holds Val of the reply, so an empty or non-numeric reply reads as 0. Each step
         ' tests the highest remaining bit and subtracts it. For example, 37 sets input 6 (37 - 32
         ' = 5), then input 3 (5 - 4 = 1), then input 1. Only six bits are decoded, so the value is
         ' expected to be below 64.
@@ -632,7 +637,7 @@ Partial Public Class frmMain
         'Determine sensor outputs
         SerialPort1.Write("@" & SMC_COMM.Axis & SMC_COMM.xORy & "VO" & vbCr)
         Call Pause(0.05)               'give the unit time to respond
-        UC = ReceiveAscii()     'Receive data into buffer
+        UC = Val(ReceiveAscii())     'Receive data into buffer
 
         ' This uses the same bit decoding over eight outputs, for values 0 to 255. For example,
         ' 130 sets output 8 (130 - 128 = 2), then output 2.

@@ -46,6 +46,8 @@ Partial Public Class frmMain
         word = ReceiveAscii() '0/1
         If Microsoft.VisualBasic.Left(word, 1) = "0" Then optAnalogPositionOff.Checked = True
         If Microsoft.VisualBasic.Left(word, 1) = "1" Then optAnalogPositionOn.Checked = True
+        If xORy = "X" Then Label4.Text = "Input 1 is used for this function" Else Label4.Text = "Input 2 is used for this function"
+        If xORy = "X" Then Label5.Text = "Input 1 is used for this function" Else Label5.Text = "Input 2 is used for this function"
 
         SerialPort1.Write("@" & Axis & xORy & "V/" & vbCr)  'thumbwheel index control query
         Pause(0.05)
@@ -153,6 +155,7 @@ Partial Public Class frmMain
         word = ReceiveAscii() '0/1
         If Microsoft.VisualBasic.Left(word, 1) = "0" Then optIndexOnTheFlyOff.Checked = True
         If Microsoft.VisualBasic.Left(word, 1) = "1" Then optIndexOnTheFlyOn.Checked = True
+        If xORy = "X" Then Label3.Text = "Input 3 is used for this function" Else Label3.Text = "Input 4 is used for this function"
 
         SerialPort1.Write("@" & Axis & xORy & "VED" & vbCr) 'send delay
         Pause(0.05)
@@ -301,7 +304,7 @@ Partial Public Class frmMain
     Private Sub optIndexOnTheFlyOn_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optIndexOnTheFlyOn.CheckedChanged
         If optIndexOnTheFlyOn.Checked = True Then
             ' The input number is chosen from xORy at the moment the option becomes checked.
-            ' Refresh sets Checked, so it also updates this text.
+            ' Checked set again raises no event, so the refreshes set this text themselves.
             If xORy = "X" Then Label3.Text = "Input 3 is used for this function" Else Label3.Text = "Input 4 is used for this function"
             Label3.Visible = True
         Else

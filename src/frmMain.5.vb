@@ -199,8 +199,6 @@ Err_Handler:
         ' 2 is DialogResult.Cancel, so cancelling leaves the file and NeedToSave untouched.
         If vbResponse = 2 Then Exit Sub
 
-        NeedToSave = False
-
         'create a new program file
         FileCopy(My.Application.Info.DirectoryPath & "\blank.smc", saveFD.FileName)
         ProgramName = saveFD.FileName
@@ -229,6 +227,7 @@ Err_Handler:
                 RowsAffected = cmdInsert.ExecuteNonQuery()
             Next
             conProgram.Close()
+            NeedToSave = False
 
             'change the file name
             lblCurrentFile.Text = ProgramName
@@ -325,9 +324,9 @@ Err_Handler:
             ' top and bottom margin, 54 rows fit on a page.
             If topMargin + singleLine > e.MarginBounds.Bottom Then
                 ' PrintNextRow carries the resume point to the next PrintPage call. Another page
-                ' is requested only if rows remain.
+                ' is requested even when no rows remain, so the bytes-used line is printed there.
                 PrintNextRow = count + 1
-                e.HasMorePages = (PrintNextRow <= dsProgram.Tables("Program").Rows.Count - 1)
+                e.HasMorePages = True
                 Exit Sub
             End If
 

@@ -61,25 +61,25 @@ Partial Public Class frmMain
         Temp3 = ReceiveAscii()
         lblAcceleration.Text = lblAcceleration.Text & Temp3
         ' The last character of the reply is dropped so the text box holds only the value.
-        txtSendAccel.Text = Strings.Left(Temp3, Len(Temp3) - 1)
+        txtSendAccel.Text = Strings.Left(Temp3, Math.Max(Len(Temp3) - 1, 0))
         SerialPort1.Write("@" & Axis & xORy & "VB" & Chr(13))
         input = 0.05
         Pause(input)
         Temp3 = ReceiveAscii()
         lblBaseSpeed.Text = lblBaseSpeed.Text & Temp3
-        txtSendBase.Text = Strings.Left(Temp3, Len(Temp3) - 1)
+        txtSendBase.Text = Strings.Left(Temp3, Math.Max(Len(Temp3) - 1, 0))
         SerialPort1.Write("@" & Axis & xORy & "VM" & Chr(13))
         input = 0.05
         Pause(input)
         Temp3 = ReceiveAscii()
         lblMaxSpeed.Text = lblMaxSpeed.Text & Temp3
-        txtSendMax.Text = Strings.Left(Temp3, Len(Temp3) - 1)
+        txtSendMax.Text = Strings.Left(Temp3, Math.Max(Len(Temp3) - 1, 0))
         SerialPort1.Write("@" & Axis & xORy & "VJ" & Chr(13))
         input = 0.05
         Pause(input)
         Temp3 = ReceiveAscii()
         lblJogSpeed.Text = lblJogSpeed.Text & Temp3
-        txtSendJog.Text = Strings.Left(Temp3, Len(Temp3) - 1)
+        txtSendJog.Text = Strings.Left(Temp3, Math.Max(Len(Temp3) - 1, 0))
         SerialPort1.Write("@" & Axis & xORy & "V+" & Chr(13))
         input = 0.05
         Pause(input)
@@ -116,15 +116,15 @@ Partial Public Class frmMain
         i = Temp3.IndexOf("Y") - 2
         length = Len(Temp3)
         'Display X Error Code
-        Temp3 = Mid$(Temp3, 2, i)
+        Temp3 = Mid$(Temp3, 2, Math.Max(i, 0))
         lblErrorX.Text = lblErrorX.Text & Temp3
         'Display Y Error Code
-        Temp1 = Mid$(Temp1, EndMark, Len(Temp1) - EndMark)
+        Temp1 = Mid$(Temp1, EndMark, Math.Max(Len(Temp1) - EndMark, 0))
         lblErrorY.Text = lblErrorY.Text & Temp1
         SerialPort1.Write("@" & Axis & xORy & "IR" & Chr(13))
         input = 0.05
         Pause(input)
-        Temp3 = ReceiveAscii()
+        Temp3 = Val(ReceiveAscii())
         ' The reply string is converted to a number for these tests. Each bit weight is peeled off
         ' from the highest down, so the order must stay descending. For example, 37 sets input 6
         ' (leaving 5), then input 3 (leaving 1), then input 1.
@@ -162,7 +162,7 @@ Partial Public Class frmMain
         SerialPort1.Write("@" & Axis & xORy & "VO" & Chr(13))
         input = 0.05
         Pause(input)
-        Temp3 = ReceiveAscii()
+        Temp3 = Val(ReceiveAscii())
         ' Same peeling as the inputs, over eight bits. For example, 130 sets output 8 (leaving 2),
         ' then output 2.
         If Temp3 > 127 Then

@@ -291,27 +291,26 @@ Partial Public Class frmMain
         Temp = ReceiveAscii()
         lblEncoderDelay.Text = lblEncoderDelay.Text & Temp
         ' The last character of the reply is dropped before it fills the text box, while the label
-        ' shows the full reply. An empty reply gives Len - 1 = -1, which Strings.Left rejects with
-        ' an exception.
-        txtSendDelay.Text = Strings.Left(Temp, Len(Temp) - 1)
+        ' shows the full reply. An empty reply, when the unit does not answer, leaves the box empty.
+        txtSendDelay.Text = Strings.Left(Temp, Math.Max(Len(Temp) - 1, 0))
 
         SerialPort1.Write("@" & Axis & xORy & "VEM" & vbCr)
         Pause(0.05)
         Temp = ReceiveAscii()
         lblMotorRatio.Text = lblMotorRatio.Text & Temp
-        txtSendRatio.Text = Strings.Left(Temp, Len(Temp) - 1)
+        txtSendRatio.Text = Strings.Left(Temp, Math.Max(Len(Temp) - 1, 0))
 
         SerialPort1.Write("@" & Axis & xORy & "VER" & vbCr)
         Pause(0.05)
         Temp = ReceiveAscii()
         lblEncoderRetries.Text = lblEncoderRetries.Text & Temp
-        txtSendRetries.Text = Strings.Left(Temp, Len(Temp) - 1)
+        txtSendRetries.Text = Strings.Left(Temp, Math.Max(Len(Temp) - 1, 0))
 
         SerialPort1.Write("@" & Axis & xORy & "VEW" & vbCr)
         Pause(0.05)
         Temp = ReceiveAscii()
         lblEncoderWindow.Text = lblEncoderWindow.Text & Temp
-        txtSendWindow.Text = Strings.Left(Temp, Len(Temp) - 1)
+        txtSendWindow.Text = Strings.Left(Temp, Math.Max(Len(Temp) - 1, 0))
 
         SerialPort1.Write("@" & Axis & xORy & "VZ" & vbCr)
         Pause(0.05)
@@ -327,13 +326,13 @@ Partial Public Class frmMain
         Pause(0.05)
         Temp = ReceiveAscii()
         lblOutputPosition.Text = lblOutputPosition.Text & Temp
-        txtSendOutputPosition.Text = Strings.Left(Temp, Len(Temp) - 1)
+        txtSendOutputPosition.Text = Strings.Left(Temp, Math.Max(Len(Temp) - 1, 0))
 
         SerialPort1.Write("@" & Axis & xORy & "VC" & vbCr)
         Pause(0.05)
         Temp = ReceiveAscii()
         lblOutputSteps.Text = lblOutputSteps.Text & Temp
-        txtSendStepsBetweenOutputs.Text = Strings.Left(Temp, Len(Temp) - 1)
+        txtSendStepsBetweenOutputs.Text = Strings.Left(Temp, Math.Max(Len(Temp) - 1, 0))
 
         SerialPort1.Write("@" & Axis & xORy & "V^" & vbCr)
         Pause(0.05)
@@ -341,13 +340,13 @@ Partial Public Class frmMain
         lblOutputCounts.Text = lblOutputCounts.Text & Temp
         ' Filling the box raises its TextChanged handler, which clears any reply that is not zero
         ' to three digits. Filling the boxes never sends anything back to the controller.
-        txtSendNumberOfOutputs.Text = Strings.Left(Temp, Len(Temp) - 1)
+        txtSendNumberOfOutputs.Text = Strings.Left(Temp, Math.Max(Len(Temp) - 1, 0))
 
         SerialPort1.Write("@" & Axis & xORy & "VN" & vbCr)
         Pause(0.05)
         Temp = ReceiveAscii()
         lblRegistrationIndex.Text = lblRegistrationIndex.Text & Temp
-        txtSendRegistrationIndex.Text = Strings.Left(Temp, Len(Temp) - 1)
+        txtSendRegistrationIndex.Text = Strings.Left(Temp, Math.Max(Len(Temp) - 1, 0))
 
         SerialPort1.Write("@" & Axis & xORy & "V+" & vbCr)
         Pause(0.05)

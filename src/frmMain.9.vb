@@ -186,8 +186,8 @@ Partial Public Class frmMain
         s = Communications.ReceiveAscii
         lblAnalogSpeedLower.Text = lblAnalogSpeedLower.Text & s
         ' Drops the last character of the reply, e.g. "500" plus terminator gives "500". The label
-        ' keeps the full reply. This assumes at least one character came back.
-        txtAnalogSpeedLow.Text = Strings.Left(s, Len(s) - 1)
+        ' keeps the full reply. An empty reply leaves the box empty.
+        txtAnalogSpeedLow.Text = Strings.Left(s, Math.Max(Len(s) - 1, 0))
 
         ' The speed value is queried only when the option read by "V;" above is on. That query
         ' must therefore stay earlier in the sequence.
@@ -206,14 +206,14 @@ Partial Public Class frmMain
         Pause(d)
         s = Communications.ReceiveAscii
         lblAnalogSpeedUpper.Text = lblAnalogSpeedUpper.Text & s
-        txtAnalogSpeedHigh.Text = Strings.Left(s, Len(s) - 1)
+        txtAnalogSpeedHigh.Text = Strings.Left(s, Math.Max(Len(s) - 1, 0))
 
         SerialPort1.Write("@" + Axis + xORy + "V{" + vbCr)
         d = 0.05
         Pause(d)
         s = Communications.ReceiveAscii
         lblAnalogPositionLower.Text = lblAnalogPositionLower.Text & s
-        txtAnalogPositionLow.Text = Strings.Left(s, Len(s) - 1)
+        txtAnalogPositionLow.Text = Strings.Left(s, Math.Max(Len(s) - 1, 0))
 
         ' Depends on the "V:" read above, in the same way.
         If optAnalogPositionOn.Checked Then
@@ -231,7 +231,7 @@ Partial Public Class frmMain
         Pause(d)
         s = Communications.ReceiveAscii
         lblAnalogPositionUpper.Text = lblAnalogPositionUpper.Text & s
-        txtAnalogPositionHigh.Text = Strings.Left(s, Len(s) - 1)
+        txtAnalogPositionHigh.Text = Strings.Left(s, Math.Max(Len(s) - 1, 0))
 
         ' Depends on the "V/" read above.
         If optThumbwheelOn.Checked Then
@@ -455,7 +455,7 @@ Partial Public Class frmMain
             Exit Sub
         End If
 
-        If dgView.SelectedRows.Count = 1 Then
+        If dgView.SelectedRows.Count = 1 AndAlso Not dgView.SelectedRows(0).IsNewRow Then
             For Each Row As DataGridViewRow In dgView.SelectedRows
                 Index = Row.Index
             Next

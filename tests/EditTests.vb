@@ -64,18 +64,20 @@ Public Class EditTests
                        Command(4, "optLoadUR1", "txtLoadUR1=500"),
                        Command(4, "optIncUR", "cbIncUR=2", "txtIncUR=10"),
                        Command(4, "optUREqual", "cbUR1Equal=0", "cbUR2Equal=1"),
+                       Command(4, "optLoadUR3", "txtLoadUR3=7.5"),
+                       Command(4, "optDecUR", "cbDecUR=1", "txtDecUR=20.5"),
                        Command(0, "optQuit")}
                    For Each reply As Action(Of Form) In answers
                        Ui.Answer(reply)
                        Ui.Main.cmdAdd.PerformClick()
                    Next
-                   Assert.Equal({"XA2500", "XN500" & vbCr & "@0XG", "XH0", "&31", "LSTART", "XED20", "XSTART", "X;1", ")hello", "g1500", "i310", "ue12", "Q"}, Commands())
+                   Assert.Equal({"XA2500", "XN500" & vbCr & "@0XG", "XH0", "&31", "LSTART", "XED20", "XSTART", "X;1", ")hello", "g1500", "i310", "ue12", "g37", "d220", "Q"}, Commands())
                    Dim rows As DataRowCollection = dsProgram.Tables("Program").Rows
                    Assert.Equal({"X axis >> Acceleration=2500 steps/(sec²)", "ramp"}, {rows(0)(3), rows(0)(4)})
                    Assert.Equal({"Label=START", "Goto START", "If UR 1 is equal to UR 2, execute next line. "}, {rows(4)(3), rows(6)(3), rows(11)(3)})
                    Assert.DoesNotContain(rows.Cast(Of DataRow), Function(r) CStr(r(3)) = "!")
                    Assert.Equal({"13", "6"}, {rows(12)(0), rows(1)(1)})
-                   Assert.Equal(14, Ui.Main.dgView.Rows.Count)
+                   Assert.Equal(16, Ui.Main.dgView.Rows.Count)
                    Assert.StartsWith("Memory: ", Ui.Main.lblBytesUsed.Text)
                    Assert.True(NeedToSave)
                End Sub)
@@ -173,18 +175,21 @@ Public Class EditTests
                        Ui.Answer(reply)
                        Ui.Main.cmdAdd.PerformClick()
                    Next
+                   Add_Command("XN", "")
+                   UpdateAddress()
                    Dim before() As String = Commands()
                    Assert.Equal({"X axis >> Go relative 500 steps", "X axis >> Go to position -300", "X axis >> Go relative thumbwheel index", "X axis >> Go to position from analog input"}, dsProgram.Tables("Program").Rows.Cast(Of DataRow).Take(4).Select(Function(r) CStr(r(3))))
                    Dim seen As New List(Of String)
-                   For row As Integer = 0 To 5
+                   For row As Integer = 0 To 6
                        SelectRow(row)
                        Ui.Answer(Sub(f)
                                      seen.Add(Shown(CType(f, frmCommands)))
                                      CType(f, frmCommands).cmdOK.PerformClick()
+                                     If f.Visible Then CType(f, frmCommands).cmdCancel.PerformClick()
                                  End Sub)
                        Ui.Main.cmdChange.PerformClick()
                    Next
-                   Assert.Equal({"0 txtGoRelative=500 optGoRelative", "0 txtGoAbsolute=-300 optGoAbsolute", "2 txtComment2=wheel optSetThumbwheel", "3 optSetAnalogPosition", "1 txtOutputValue=1 txtOutputNumber=5 optOutputBit", "4 txtLoadUR2=7 optLoadUR2"}, seen)
+                   Assert.Equal({"0 txtGoRelative=500 optGoRelative", "0 txtGoAbsolute=-300 optGoAbsolute", "2 txtComment2=wheel optSetThumbwheel", "3 optSetAnalogPosition", "1 txtOutputValue=1 txtOutputNumber=5 optOutputBit", "4 txtLoadUR2=7 optLoadUR2", "3 txtRegistrationIndex=ThmbWhl optRegistrationIndex"}, seen)
                    Assert.Equal(before, Commands())
                    Assert.Equal("wheel", dsProgram.Tables("Program").Rows(2)(4))
                End Sub)

@@ -85,7 +85,22 @@ Public Class FileTests
                    Assert.Equal(4, saved.Rows.Count)
                    Assert.Equal({"2", "6", "XN500" & vbCr & "@0XG"}, {saved.Rows(1)(0), saved.Rows(1)(1), saved.Rows(1)(2)})
 
+                   ' Saved again over a file that another program holds locked: the rows cannot
+                   ' be written, so the program stays unsaved and New asks first.
+                   Dim locked As String = IO.Path.Combine(Ui.Folder, "locked.mdb")
+                   IO.File.Copy(IO.Path.Combine(Ui.Folder, "blank.smc"), locked, True)
+                   Using holder As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & locked)
+                       holder.Open()
+                       Call New Mono.Data.Sqlite.SqliteCommand("BEGIN EXCLUSIVE", holder).ExecuteNonQuery()
+                       NeedToSave = True
+                       Ui.Answer(Ui.Choose(Ui.Main.saveFD, locked), Ui.Press(DialogResult.OK))
+                       Ui.Main.mnuSaveProgramAs.PerformClick()
+                   End Using
+                   Assert.Contains("locked", Ui.Messages.Last())
+                   Ui.Answer(Ui.Press(DialogResult.No))
                    Ui.Main.cmdNew.PerformClick()
+                   Assert.Equal({"Warning: The current program has not been saved.  Click Yes to to save or No to loose your changes."}, Ui.Messages)
+                   NeedToSave = False
                    Ui.Answer(Ui.Choose(Ui.Main.openFD, IO.Path.Combine(Ui.Folder, "config1.smc")))
                    Ui.Main.mnuOpenProgram.PerformClick()
                    Assert.StartsWith("Open program file error: ", Assert.Single(Ui.Messages))

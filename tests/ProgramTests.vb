@@ -42,12 +42,15 @@ Public Class ProgramTests
     Public Sub SendThenUploadGivesTheProgramBack()
         UnitTests.Connected()
         Ui.Run(Sub()
-                   MakeProgram("LSTART", "XA2500", "XN500" & vbCr & "@0XG", "W100", "<START_3", "XSTART", "Q")
+                   MakeProgram("LSTART", "XA2500", "XN500" & vbCr & "@0XG", "W100", "<START_3", "XSTART", "X,", "XM", "XN", "Q")
                    SendProgram()
-                   Assert.Equal({"XA2500", "XN500", "XG", "XW100", "X<0_3", "XX0", "XQ"}, Ui.Unit.Program)
+                   Assert.Equal({"XA2500", "XN500", "XG", "XW100", "X<0_3", "XX0", "X,", "XM", "XN", "XQ"}, Ui.Unit.Program)
                    Assert.False(Ui.Main.ProgressBar1.Visible)
                    Ui.Main.mnuUploadProgram.PerformClick()
-                   Assert.Equal({"LADD0", "XA2500", "XN500" & vbCr & "@0XG", "W100", "<ADD0_3", "XADD0", "Q"}, Commands())
+                   Assert.Equal({"LADD0", "XA2500", "XN500" & vbCr & "@0XG", "W100", "<ADD0_3", "XADD0", "X,", "XM", "XN", "Q"}, Commands())
+                   Dim rows As DataRowCollection = dsProgram.Tables("Program").Rows
+                   Assert.Equal({"X axis >> Stop soft", "X axis >> Registration index=Thumbwheel", "41"}, {rows(6)(3), rows(8)(3), rows(9)(1)})
+                   Assert.Equal("Memory: 44 of 2046 bytes used.", Ui.Main.lblBytesUsed.Text)
                    Assert.True(NeedToSave)
                    NeedToSave = False
                End Sub)

@@ -38,6 +38,8 @@ Public Class ToolTests
                    Assert.Equal({"Error Code X: 0", "Error Code Y: 1"}, {reader.lblErrorX.Text, reader.lblErrorY.Text})
                    reader.cmdRead.PerformClick()
                    Assert.Equal("Error Code Y: 0", reader.lblErrorY.Text)
+                   UnitTests.Unanswered(Sub() reader.cmdRead.PerformClick())
+                   Assert.Equal({"Error Code X: ", "Error Code Y: "}, {reader.lblErrorX.Text, reader.lblErrorY.Text})
                    reader.Close()
 
                    Ui.Main.mnuDisconnect.PerformClick()

@@ -19,6 +19,18 @@ Public Class UnitTests
                End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Runs a read-back while the unit does not answer (it has been given another address), then
+    ''' checks that the cursor and menus are back.
+    ''' </summary>
+    Friend Shared Sub Unanswered(ByVal readBack As Action)
+        Ui.Unit.Address = "9"
+        readBack()
+        Ui.Unit.Address = "0"
+        Assert.Equal(Cursors.Default, Ui.Main.Cursor)
+        Assert.True(Ui.Main.mnuFile.Enabled)
+    End Sub
+
     <Fact>
     Public Sub ConnectAndDisconnectToggle()
         Connected()
@@ -145,6 +157,11 @@ Public Class UnitTests
                    Assert.Equal({"Error Code X: 0", "Error Code Y: 0"}, {main.lblErrorX.Text, main.lblErrorY.Text})
                    Assert.Equal({True, False, True}, {main.chkInput1.Checked, main.chkInput2.Checked, main.chkInput3.Checked})
                    Assert.Equal({True, True, False}, {main.chkOutput3.Checked, main.chkOutput8.Checked, main.chkOutput2.Checked})
+
+                   Unanswered(Sub() main.cmdVerifyParameters.PerformClick())
+                   Assert.Equal({"", "Error Code X: ", "Error Code Y: "}, {main.txtSendAccel.Text, main.lblErrorX.Text, main.lblErrorY.Text})
+                   Assert.False(main.chkInput1.Checked)
+                   Unanswered(Sub() main.updateRTMTab())
                End Sub)
     End Sub
 
@@ -210,6 +227,16 @@ Public Class UnitTests
                    main.cmdStopHard2.PerformClick()
                    main.cmdStopHard3.PerformClick()
 
+                   main.SerialPort1.Write("@0Y'1" & vbCr)
+                   main.TabControl1.SelectedIndex = 0
+                   main.optRTMYAxis.Checked = True
+                   main.updateEORITab()
+                   Assert.Equal("Input 4 is used for this function", main.Label3.Text)
+                   main.optRTMXAxis.Checked = True
+                   main.TabControl1.SelectedIndex = 1
+                   Unanswered(Sub() main.cmdVerifyParameters1.PerformClick())
+                   Assert.Equal({"", "Registration Index: "}, {main.txtSendDelay.Text, main.lblRegistrationIndex.Text})
+
                    main.optEncoderOff.Checked = True
                    main.TabControl1.SelectedIndex = 0
                    main.TabControl1.SelectedIndex = 1
@@ -247,6 +274,16 @@ Public Class UnitTests
                    main.cmdSlew1.PerformClick()
                    main.cmdStopHard4.PerformClick()
                    main.cmdStopHard5.PerformClick()
+
+                   main.SerialPort1.Write("@0Y;1" & vbCr & "@0Y:1" & vbCr)
+                   main.TabControl1.SelectedIndex = 0
+                   main.optRTMYAxis.Checked = True
+                   main.updateAITOTab()
+                   Assert.Equal({"Input 2 is used for this function", "Input 2 is used for this function"}, {main.Label4.Text, main.Label5.Text})
+                   main.optRTMXAxis.Checked = True
+                   main.TabControl1.SelectedIndex = 2
+                   Unanswered(Sub() main.cmdVerifyParameters2.PerformClick())
+                   Assert.Equal({"", "Analog Speed Upper: "}, {main.txtAnalogSpeedLow.Text, main.lblAnalogSpeedUpper.Text})
 
                    main.optAnalogSpeedOff.Checked = True
                    main.TabControl1.SelectedIndex = 0
