@@ -1,4 +1,0 @@
-Partial Class frmCommands
-    Inherits System.Windows.Forms.Form
-
-End Class
