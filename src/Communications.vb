@@ -10,7 +10,6 @@ Module Communications
         Dim t As Single
         t = DateAndTime.Timer
         Dim i, ii As Short
-        Dim StTmp As String
         If frmMain.SerialPort1.IsOpen = 0 Then
             ReceiveAscii = ""
             ErrorMessage = "ERROR: There is no data in the serial port!"
@@ -21,7 +20,7 @@ Module Communications
             Application.DoEvents()
             ' Timer starts again from 0 at midnight, so the start moves back a day with it.
             If DateAndTime.Timer < t - 1 Then t = t - 86400
-            If DateAndTime.Timer - t > 0.5 Then
+            If DateAndTime.Timer - t > DefaultTimeout Then
                 ReceiveAscii = ""
                 ErrorMessage = "ERROR: There is no data in the serial port!"
                 Exit Function
@@ -33,17 +32,14 @@ Module Communications
         ' The loop ends once BytesToRead is unchanged across one 0.1 s pause.
         While (i <> ii)
             i = frmMain.SerialPort1.BytesToRead
-            Dim secs As Single = 0.1
-            Pause(secs)
+            Pause(0.1)
             Try
                 ii = frmMain.SerialPort1.BytesToRead
             Catch e As Exception
                 Exit While
             End Try
         End While
-        StTmp = frmMain.SerialPort1.ReadExisting
-
-        ReceiveAscii = StTmp
+        ReceiveAscii = frmMain.SerialPort1.ReadExisting
 
 
     End Function
@@ -112,8 +108,7 @@ Module Communications
             frmMain.lblConnected.Text = "The Unit is Connected"
             frmMain.lblConnected.ForeColor = Color.Blue
             frmMain.SerialPort1.Write("@" & Axis & xORy & "$" & Chr(13))
-            Dim Secs As Single = 0.1
-            Pause(Secs)
+            Pause(0.1)
 
             Temp = ReceiveAscii()
             ' Takes reply characters 4-5 for the model and 8-11 for the revision. A shorter reply
@@ -170,13 +165,11 @@ HasError:
         End If
         frmMain.SerialPort1.Write("@" & Axis & "." & Chr(13))
         ' -- Wait 1/2 second for response
-        Dim secs As Single = 0.5
-        Pause(secs)
+        Pause(DefaultTimeout)
         ' -- Tell axis to get out of JOG
         frmMain.SerialPort1.Write("@" & Axis & xORy & "!" & Chr(13))
         ' -- Wait 1/2 second for response
-        secs = 0.5
-        Pause(secs)
+        Pause(DefaultTimeout)
 
 
         ' -- Make sure any extra characters in the read buffer have been read
@@ -187,8 +180,7 @@ HasError:
         '    the Axis variable to the value of address "Axis"
         frmMain.SerialPort1.Write("@" & Axis & xORy & "$" & Chr(13))
         ' -- Wait 1/2 second for response
-        secs = 0.5
-        Pause(secs)
+        Pause(DefaultTimeout)
 
         Dim TempVar As String
         If BufferHasData() Then

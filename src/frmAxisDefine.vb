@@ -23,8 +23,7 @@ Public Class frmAxisDefine
                 ReceiveAscii()
             End If
             frmMain.SerialPort1.Write("@%" & Chr(13))
-            Dim TimeP1 As Single = 0.05
-            Pause(TimeP1)
+            Pause(0.05)
             TempVar = ReceiveAscii()
             lblCurrentAxis.Text = lblCurrentAxis.Text & TempVar
 

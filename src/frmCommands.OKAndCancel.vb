@@ -318,7 +318,7 @@ Partial Public Class frmCommands
 
                     ' For example, label "abc" with count 10 gives "<ABC_10". The count is already
                     ' a whole number, so its text has no decimal point.
-                    CommandToAdd = "<" & UCase(txtInnerLoopLineNumber.Text) & "_" & CType(d, String)
+                    CommandToAdd = "<" & UCase(txtInnerLoopLineNumber.Text) & "_" & d
                     Me.Close()
                 ElseIf optOuterLoop.Checked Then
                     d = Int(Val(txtOuterLoopTimesToLoop.Text))
@@ -333,7 +333,7 @@ Partial Public Class frmCommands
                         Exit Select
                     End If
 
-                    CommandToAdd = ">" & UCase(txtOuterLoopLineNumber.Text) & "_" & CType(d, String)
+                    CommandToAdd = ">" & UCase(txtOuterLoopLineNumber.Text) & "_" & d
                     Me.Close()
                 ElseIf optEncoderOff.Checked Then
                     CommandToAdd = xORy & "EA0"
@@ -624,7 +624,7 @@ Partial Public Class frmCommands
                     ' Int converts the item text to a whole number. The register and amount are
                     ' then joined with no separator, so an item reading "3" with amount 10 gives
                     ' "d310".
-                    d = CDbl(Int(cbDecUR.SelectedItem.ToString()))
+                    d = Int(cbDecUR.SelectedItem.ToString())
                     CommandToAdd = "d" & d.ToString & Int(Val(txtDecUR.Text))
                     Me.Close()
 
@@ -645,7 +645,7 @@ Partial Public Class frmCommands
                         Exit Select
                     End If
 
-                    d = CDbl(Int(cbIncUR.SelectedItem.ToString()))
+                    d = Int(cbIncUR.SelectedItem.ToString())
                     CommandToAdd = "i" & d.ToString & Int(Val(txtIncUR.Text))
                     Me.Close()
 

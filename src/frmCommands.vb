@@ -247,7 +247,7 @@ Partial Public Class frmCommands
             For j = 0 To 9
                 ' Str of a non-negative number has a leading space, so Right(..., 1) is the bare
                 ' digit; for j = 3, Str gives " 3" and this compares against "3".
-                If CStr(Mid(txtAcceleration.Text, i, 1)) = CStr(Microsoft.VisualBasic.Right(Str(j), 1)) Then NaN = True : Exit For
+                If Mid(txtAcceleration.Text, i, 1) = Microsoft.VisualBasic.Right(Str(j), 1) Then NaN = True : Exit For
             Next j
             ' A single non-digit clears the whole box rather than dropping just that character;
             ' for "12a4" the box becomes empty.
@@ -291,7 +291,7 @@ Partial Public Class frmCommands
         For i = 1 To Len(txtBaseSpeed.Text)
             NaN = False
             For j = 0 To 9
-                If CStr(Mid(txtBaseSpeed.Text, i, 1)) = CStr(Microsoft.VisualBasic.Right(Str(j), 1)) Then NaN = True : Exit For
+                If Mid(txtBaseSpeed.Text, i, 1) = Microsoft.VisualBasic.Right(Str(j), 1) Then NaN = True : Exit For
             Next j
             If NaN = False Then txtBaseSpeed.Text = ""
         Next i

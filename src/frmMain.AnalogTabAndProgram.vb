@@ -69,8 +69,7 @@ Partial Public Class frmMain
         ' The mode command goes first and the start command "G" follows after a pause. The same
         ' order is used for the thumbwheel index.
         SerialPort1.Write("@" + Axis + xORy + "P" + vbCr)
-        Dim d As Single = 0.1
-        Pause(d)
+        Pause(0.1)
         SerialPort1.Write("@" + Axis + xORy + "G" + vbCr)
     End Sub
 
@@ -111,8 +110,7 @@ Partial Public Class frmMain
             Exit Sub
         End If
         SerialPort1.Write("@" + Axis + xORy + "N" + vbCr)
-        Dim d As Single = 0.1
-        Pause(d)
+        Pause(0.1)
         SerialPort1.Write("@" + Axis + xORy + "G" + vbCr)
     End Sub
 
@@ -131,8 +129,7 @@ Partial Public Class frmMain
         End If
         Dim s As String
         SerialPort1.Write("@" + Axis + xORy + "VF" + vbCr)
-        Dim d As Single = 0.05
-        Pause(d)
+        Pause(0.05)
         s = Communications.ReceiveAscii
         ' A reply starting with "1" ends the read-back before any label is touched.
         If Strings.Left(s, 1) = "1" Then Exit Sub
@@ -159,30 +156,26 @@ Partial Public Class frmMain
         ' Drains stale input so the next read belongs to the "V;" query.
         If Communications.BufferHasData Then Communications.ReceiveAscii()
         SerialPort1.Write("@" + Axis + xORy + "V;" + vbCr)
-        d = 0.05
-        Pause(d)
+        Pause(0.05)
         s = Communications.ReceiveAscii
         ' Replies other than "0" or "1" leave both options as they were.
         If Strings.Left(s, 1) = "0" Then optAnalogSpeedOff.Checked = True
         If Strings.Left(s, 1) = "1" Then optAnalogSpeedOn.Checked = True
 
         SerialPort1.Write("@" + Axis + xORy + "V:" + vbCr)
-        d = 0.05
-        Pause(d)
+        Pause(0.05)
         s = Communications.ReceiveAscii
         If Strings.Left(s, 1) = "0" Then optAnalogPositionOff.Checked = True
         If Strings.Left(s, 1) = "1" Then optAnalogPositionOn.Checked = True
 
         SerialPort1.Write("@" + Axis + xORy + "V/" + vbCr)
-        d = 0.05
-        Pause(d)
+        Pause(0.05)
         s = Communications.ReceiveAscii
         If Strings.Left(s, 1) = "0" Then optThumbwheelOff.Checked = True
         If Strings.Left(s, 1) = "1" Then optThumbwheelOn.Checked = True
 
         SerialPort1.Write("@" + Axis + xORy + "V[" + vbCr)
-        d = 0.05
-        Pause(d)
+        Pause(0.05)
         s = Communications.ReceiveAscii
         lblAnalogSpeedLower.Text = lblAnalogSpeedLower.Text & s
         ' Drops the last character of the reply, e.g. "500" plus terminator gives "500". The label
@@ -193,8 +186,7 @@ Partial Public Class frmMain
         ' must therefore stay earlier in the sequence.
         If optAnalogSpeedOn.Checked Then
             SerialPort1.Write("@" + Axis + xORy + "VM" + vbCr)
-            d = 0.05
-            Pause(d)
+            Pause(0.05)
             s = Communications.ReceiveAscii
         Else
             s = "Not Enabled"
@@ -202,15 +194,13 @@ Partial Public Class frmMain
         lblAnalogSpeed.Text = lblAnalogSpeed.Text & s
 
         SerialPort1.Write("@" + Axis + xORy + "V]" + vbCr)
-        d = 0.05
-        Pause(d)
+        Pause(0.05)
         s = Communications.ReceiveAscii
         lblAnalogSpeedUpper.Text = lblAnalogSpeedUpper.Text & s
         txtAnalogSpeedHigh.Text = Strings.Left(s, Math.Max(Len(s) - 1, 0))
 
         SerialPort1.Write("@" + Axis + xORy + "V{" + vbCr)
-        d = 0.05
-        Pause(d)
+        Pause(0.05)
         s = Communications.ReceiveAscii
         lblAnalogPositionLower.Text = lblAnalogPositionLower.Text & s
         txtAnalogPositionLow.Text = Strings.Left(s, Math.Max(Len(s) - 1, 0))
@@ -218,8 +208,7 @@ Partial Public Class frmMain
         ' Depends on the "V:" read above, in the same way.
         If optAnalogPositionOn.Checked Then
             SerialPort1.Write("@" + Axis + xORy + "VZ" + vbCr)
-            d = 0.05
-            Pause(d)
+            Pause(0.05)
             s = Communications.ReceiveAscii
         Else
             s = "Not Enabled"
@@ -227,8 +216,7 @@ Partial Public Class frmMain
         lblAnalogPosition.Text = lblAnalogPosition.Text & s
 
         SerialPort1.Write("@" + Axis + xORy + "V}" + vbCr)
-        d = 0.05
-        Pause(d)
+        Pause(0.05)
         s = Communications.ReceiveAscii
         lblAnalogPositionUpper.Text = lblAnalogPositionUpper.Text & s
         txtAnalogPositionHigh.Text = Strings.Left(s, Math.Max(Len(s) - 1, 0))
@@ -236,8 +224,7 @@ Partial Public Class frmMain
         ' Depends on the "V/" read above.
         If optThumbwheelOn.Checked Then
             SerialPort1.Write("@" + Axis + xORy + "VN" + vbCr)
-            d = 0.05
-            Pause(d)
+            Pause(0.05)
             s = Communications.ReceiveAscii
         Else
             s = "Not Enabled"
@@ -245,8 +232,7 @@ Partial Public Class frmMain
         lblThumbwheelIndex.Text = lblThumbwheelIndex.Text & s
 
         SerialPort1.Write("@" + Axis + xORy + "V+" + vbCr)
-        d = 0.05
-        Pause(d)
+        Pause(0.05)
         s = Communications.ReceiveAscii
         ' "0" selects counterclockwise and "1" clockwise for the current axis.
         If Strings.Left(s, 1) = "0" Then optCCW1.Checked = True
@@ -262,8 +248,8 @@ Partial Public Class frmMain
             MsgBox("The program is empty.", MsgBoxStyle.Critical)
             Exit Sub
         ElseIf CodeOKToSend = False Then
-            ' CodeOKToSend decides. The 2046 here appears only in the message text.
-            MsgBox("The program size exceeds available memory.  The program cannot be sent until total memory usage is reduced to " & 2046 & " bytes or less.", MsgBoxStyle.Critical)
+            ' CodeOKToSend decides. MemorySize appears only in the message text.
+            MsgBox("The program size exceeds available memory.  The program cannot be sent until total memory usage is reduced to " & MemorySize & " bytes or less.", MsgBoxStyle.Critical)
             Exit Sub
         End If
         ' Falls back to axis X when no valid axis is selected.
@@ -339,8 +325,7 @@ Partial Public Class frmMain
         ' Stops the axis and pauses before changing autostart. Enable, disable and run all use
         ' this stop-then-command order.
         SerialPort1.Write("@" + Axis + xORy + "." + vbCr)
-        Dim d As Single = 0.5
-        Pause(d)
+        Pause(0.5)
         SerialPort1.Write("@" + Axis + xORy + "U1" + vbCr)
     End Sub
 
@@ -350,8 +335,7 @@ Partial Public Class frmMain
             Exit Sub
         End If
         SerialPort1.Write("@" + Axis + xORy + "." + vbCr)
-        Dim d As Single = 0.5
-        Pause(d)
+        Pause(0.5)
         SerialPort1.Write("@" + Axis + xORy + "U0" + vbCr)
     End Sub
 
@@ -361,8 +345,7 @@ Partial Public Class frmMain
             Exit Sub
         End If
         SerialPort1.Write("@" + Axis + xORy + "." + vbCr)
-        Dim d As Single = 0.5
-        Pause(d)
+        Pause(0.5)
         SerialPort1.Write("@" + Axis + xORy + "R0" + vbCr)
     End Sub
 
@@ -373,8 +356,7 @@ Partial Public Class frmMain
         End If
         ' This stop has no axis letter. It is sent twice with a pause between.
         SerialPort1.Write("@" + Axis + "." + vbCr)
-        Dim d As Single = 0.2
-        Pause(d)
+        Pause(0.2)
         SerialPort1.Write("@" + Axis + "." + vbCr)
     End Sub
 

@@ -10,7 +10,6 @@ Partial Public Class frmMain
         Dim Temp1 As String
         Dim Temp2 As String
         Dim Temp3 As String
-        Dim input As Single
 
         If SMC_COMM.Connected = False Then
             NotConnectedMessage()
@@ -24,8 +23,7 @@ Partial Public Class frmMain
 
         'clear any CONFIG NAK
         SerialPort1.Write("@" & Axis & xORy & "VF" & Chr(13))
-        input = 0.05
-        Pause(input)
+        Pause(0.05)
         Temp3 = ReceiveAscii()
         ' A reply starting with "1" ends the read-back here, before the cursor changes or any
         ' label is reset.
@@ -56,57 +54,48 @@ Partial Public Class frmMain
         ' Each value is a write, a fixed pause, then one read, so the replies arrive in the order
         ' of the queries.
         SerialPort1.Write("@" & Axis & xORy & "VA" & Chr(13))
-        input = 0.05
-        Pause(input)
+        Pause(0.05)
         Temp3 = ReceiveAscii()
         lblAcceleration.Text = lblAcceleration.Text & Temp3
         ' The last character of the reply is dropped so the text box holds only the value.
         txtSendAccel.Text = Strings.Left(Temp3, Math.Max(Len(Temp3) - 1, 0))
         SerialPort1.Write("@" & Axis & xORy & "VB" & Chr(13))
-        input = 0.05
-        Pause(input)
+        Pause(0.05)
         Temp3 = ReceiveAscii()
         lblBaseSpeed.Text = lblBaseSpeed.Text & Temp3
         txtSendBase.Text = Strings.Left(Temp3, Math.Max(Len(Temp3) - 1, 0))
         SerialPort1.Write("@" & Axis & xORy & "VM" & Chr(13))
-        input = 0.05
-        Pause(input)
+        Pause(0.05)
         Temp3 = ReceiveAscii()
         lblMaxSpeed.Text = lblMaxSpeed.Text & Temp3
         txtSendMax.Text = Strings.Left(Temp3, Math.Max(Len(Temp3) - 1, 0))
         SerialPort1.Write("@" & Axis & xORy & "VJ" & Chr(13))
-        input = 0.05
-        Pause(input)
+        Pause(0.05)
         Temp3 = ReceiveAscii()
         lblJogSpeed.Text = lblJogSpeed.Text & Temp3
         txtSendJog.Text = Strings.Left(Temp3, Math.Max(Len(Temp3) - 1, 0))
         SerialPort1.Write("@" & Axis & xORy & "V+" & Chr(13))
-        input = 0.05
-        Pause(input)
+        Pause(0.05)
         Temp3 = ReceiveAscii()
         ' Only a first character of "0" or "1" changes anything. Any other reply leaves the option
         ' buttons as they were.
         If Strings.Left(Temp3, 1) = "0" Then lblDirection.Text = lblDirection.Text & "CCW" : optCCW.Checked = True
         If Strings.Left(Temp3, 1) = "1" Then lblDirection.Text = lblDirection.Text & "CW" : optCW.Checked = True
         SerialPort1.Write("@" & Axis & xORy & "VT" & Chr(13))
-        input = 0.05
-        Pause(input)
+        Pause(0.05)
         Temp3 = ReceiveAscii()
         If Strings.Left(Temp3, 1) = "0" Then lblMotorCurrent.Text = lblMotorCurrent.Text & "OFF" : optMotorCurrentOff.Checked = True
         If Strings.Left(Temp3, 1) = "1" Then lblMotorCurrent.Text = lblMotorCurrent.Text & "ON" : optMotorCurrentOn.Checked = True
         SerialPort1.Write("@" & Axis & xORy & "VZ" & Chr(13))
-        input = 0.05
-        Pause(input)
+        Pause(0.05)
         Temp2 = ReceiveAscii()
         lblPosition.Text = lblPosition.Text & Temp2
         SerialPort1.Write("@" & Axis & xORy & "VEP" & Chr(13))
-        input = 0.05
-        Pause(input)
+        Pause(0.05)
         Temp3 = ReceiveAscii()
         lblEncoderPosition1.Text = lblEncoderPosition1.Text & Temp3
         SerialPort1.Write("@" & Axis & xORy & "!" & Chr(13))
-        input = 0.05
-        Pause(input)
+        Pause(0.05)
         Temp3 = ReceiveAscii()
         Temp1 = Temp3
         ' Temp3 is overwritten by the X code below, so Temp1 keeps the full reply for the Y code.
@@ -122,8 +111,7 @@ Partial Public Class frmMain
         Temp1 = Mid$(Temp1, EndMark, Math.Max(Len(Temp1) - EndMark, 0))
         lblErrorY.Text = lblErrorY.Text & Temp1
         SerialPort1.Write("@" & Axis & xORy & "IR" & Chr(13))
-        input = 0.05
-        Pause(input)
+        Pause(0.05)
         Temp3 = Val(ReceiveAscii())
         ' The reply string is converted to a number for these tests. Each bit weight is peeled off
         ' from the highest down, so the order must stay descending. For example, 37 sets input 6
@@ -160,8 +148,7 @@ Partial Public Class frmMain
         End If
         If Temp3 > 0 Then chkInput1.CheckState = CheckState.Checked Else chkInput1.CheckState = CheckState.Unchecked
         SerialPort1.Write("@" & Axis & xORy & "VO" & Chr(13))
-        input = 0.05
-        Pause(input)
+        Pause(0.05)
         Temp3 = Val(ReceiveAscii())
         ' Same peeling as the inputs, over eight bits. For example, 130 sets output 8 (leaving 2),
         ' then output 2.

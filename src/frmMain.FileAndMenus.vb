@@ -347,7 +347,6 @@ Err_Handler:
     Private Sub cmdStopProgram_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdStopProgram.Click
 
         Dim portState As Short
-        Dim position As Single
 
         'The first byte of a powerup unit contains question mark.   Clear the serial receive buffer by reading with ReceiveAscii if there are characters in the receive buffer.
 
@@ -371,8 +370,7 @@ Err_Handler:
         ' The stop is written twice with Pause(0.2) between. This addresses the axis alone, unlike
         ' mnuStopProgram_Click, which stops the X and Y channels separately.
         SerialPort1.Write("@" & Axis & "." & CR)
-        position = 0.2
-        Call Pause(position)
+        Call Pause(0.2)
         SerialPort1.Write("@" & Axis & "." & CR)
 
         If portState = 0 Then
@@ -705,11 +703,11 @@ Err_Handler:
         ' corrected every time focus leaves it.
         If Val(txtSendAccel.Text) < 100 Then
             MsgBox("Warning: The Accel lower limit is 100", MsgBoxStyle.Exclamation)
-            txtSendAccel.Text = CStr(100)
+            txtSendAccel.Text = "100"
         End If
         If Val(txtSendAccel.Text) > 9999999 Then
             MsgBox("Warning: The Accel upper limit is 9,999,999", MsgBoxStyle.Exclamation)
-            txtSendAccel.Text = CStr(9999999)
+            txtSendAccel.Text = "9999999"
         End If
 
         If Connected = False Then

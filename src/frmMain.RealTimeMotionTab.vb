@@ -10,7 +10,6 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub cmdSendBase_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSendBase.Click
         Dim intLoopCounter As Int16
-        Dim Delay As Single
         'Speed comes in as a string from the text box.
 
         'Check that the value of the string is between 1 and 5,000.
@@ -50,9 +49,8 @@ Partial Public Class frmMain
                 Next
                 SerialPort1.Write(vbCr)
                 txtSendMax.Text = txtSendBase.Text
-                Delay = 0.1
                 'Call Pause routine below, -- so the next data is not combined with "txtSendMax.Text"
-                Pause(Delay)
+                Pause(0.1)
             End If
 
             If Val(txtSendBase.Text) > Val(txtSendJog.Text) Then
@@ -65,9 +63,8 @@ Partial Public Class frmMain
                 Next
                     SerialPort1.Write(vbCr)
                     txtSendJog.Text = txtSendBase.Text
-                    Delay = 0.1
                     'Call Pause routine below, -- so the next data is not combined with "txtSendJog.Text"
-                    Pause(Delay)
+                    Pause(0.1)
             End If
 
             'Send base setting to slave - over-writes default command explained in Module 1.
@@ -94,7 +91,6 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub cmdSendMax_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSendMax.Click
         Dim intLoopCounter As Int16
-        Dim Delay As Single
         'Speed comes in as a string from the text box.
 
         'Check that the value of the string is between 1 and 65,000.
@@ -127,9 +123,8 @@ Partial Public Class frmMain
                 Next
                 SerialPort1.Write(vbCr)
                 txtSendBase.Text = txtSendMax.Text
-                Delay = 0.1
                 'Call Pause routine below, -- so the next data is not combined with "txtSendBase.Text"
-                Pause(Delay)
+                Pause(0.1)
             End If
 
             'Send new setting to slave - over-writes default command explained in Module 1.
@@ -151,7 +146,6 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub cmdSendJog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSendJog.Click
         Dim intLoopCounter As Int16
-        Dim Delay As Single
         'Speed comes in as a string from the text box.
 
         'Check that the value of the string is between 1 and 50,000.
@@ -183,9 +177,8 @@ Partial Public Class frmMain
                 Next
                 SerialPort1.Write(vbCr)
                 txtSendBase.Text = txtSendJog.Text
-                Delay = 0.1
                 'Call Pause routine below, -- so the next data is not combined with "txtSendBase.Text"
-                Pause(Delay)
+                Pause(0.1)
             End If
 
             'Send new setting to slave - over-writes default command explained in Module 1.
