@@ -770,18 +770,18 @@ Module SMC_COMM
                 frmCommands.txtComment5.Text = Comment
                 frmCommands.TabControl1.SelectedIndex = 4
             Case "u"
-                Dim Evalauting As String = Mid(Command, 3, 1)
-                If Evalauting = "g" Then
+                Dim Comparison As String = Mid(Command, 3, 1)
+                If Comparison = "g" Then
                     ' Position 3 picks the comparison (g, l, e), and positions 4 and 5 are the two
                     ' register numbers. Example: "Xug12" selects indexes 0 and 1.
                     frmCommands.cbUR1Greater.SelectedIndex = [Convert].ToInt32(Mid(Command, 4, 1)) - 1
                     frmCommands.cbUR2Greater.SelectedIndex = [Convert].ToInt32(Mid(Command, 5, 1)) - 1
                     frmCommands.optURGreater.Checked = True
-                ElseIf Evalauting = "l" Then
+                ElseIf Comparison = "l" Then
                     frmCommands.cbUR1Less.SelectedIndex = [Convert].ToInt32(Mid(Command, 4, 1)) - 1
                     frmCommands.cbUR2Less.SelectedIndex = [Convert].ToInt32(Mid(Command, 5, 1)) - 1
                     frmCommands.optURLess.Checked = True
-                ElseIf Evalauting = "e" Then
+                ElseIf Comparison = "e" Then
                     frmCommands.cbUR1Equal.SelectedIndex = [Convert].ToInt32(Mid(Command, 4, 1)) - 1
                     frmCommands.cbUR2Equal.SelectedIndex = [Convert].ToInt32(Mid(Command, 5, 1)) - 1
                     frmCommands.optUREqual.Checked = True
@@ -884,15 +884,15 @@ Module SMC_COMM
                             Dim inputvalue As String = Mid(dsProgram.Tables("Program").Rows(looper).Item(2), 3, 1)
                             dsProgram.Tables("Program").Rows(looper).Item(3) = "If input " & inputnumber & "=" & inputvalue & ", then execute the next line "
                         ElseIf firstchar = ")" Then
-                            dsProgram.Tables("Program").Rows(looper).Item(3) = "Send Text String " + GetParameter1(dsProgram.Tables("Program").Rows(looper).Item(2))
+                            dsProgram.Tables("Program").Rows(looper).Item(3) = "Send Text String " + GetAxisFreeParameter(dsProgram.Tables("Program").Rows(looper).Item(2))
                         ElseIf firstchar = "L" Then
-                            dsProgram.Tables("Program").Rows(looper).Item(3) = "Label=" + GetParameter1(dsProgram.Tables("Program").Rows(looper).Item(2))
+                            dsProgram.Tables("Program").Rows(looper).Item(3) = "Label=" + GetAxisFreeParameter(dsProgram.Tables("Program").Rows(looper).Item(2))
                         ElseIf firstchar = "Q" Then
                             dsProgram.Tables("Program").Rows(looper).Item(3) = "End of program"
                         ElseIf firstchar = "W" Then
-                            dsProgram.Tables("Program").Rows(looper).Item(3) = "Wait " + GetParameter1(dsProgram.Tables("Program").Rows(looper).Item(2)) & " msec"
+                            dsProgram.Tables("Program").Rows(looper).Item(3) = "Wait " + GetAxisFreeParameter(dsProgram.Tables("Program").Rows(looper).Item(2)) & " msec"
                         ElseIf firstchar = "X" Then
-                            dsProgram.Tables("Program").Rows(looper).Item(3) = "Goto " + GetParameter1(dsProgram.Tables("Program").Rows(looper).Item(2))
+                            dsProgram.Tables("Program").Rows(looper).Item(3) = "Goto " + GetAxisFreeParameter(dsProgram.Tables("Program").Rows(looper).Item(2))
                         ElseIf firstchar = "<" Then
                             ' No Exit For here, so the last "_" in the text sets the split.
                             ' Example: "<ADD120_3" gives "Inner loop 3 times to label ADD120".
@@ -916,7 +916,7 @@ Module SMC_COMM
                             TotalLines = Int(Right(dsProgram.Tables("Program").Rows(looper).Item(2), Len(dsProgram.Tables("Program").Rows(looper).Item(2)) - StartCounting))
                             dsProgram.Tables("Program").Rows(looper).Item(3) = "Outer loop " & TotalLines & " times to label " & holder
                         ElseIf firstchar = "?" Then
-                            dsProgram.Tables("Program").Rows(looper).Item(3) = "If input register=" + GetParameter1(dsProgram.Tables("Program").Rows(looper).Item(2)) & ", then execute the next line"
+                            dsProgram.Tables("Program").Rows(looper).Item(3) = "If input register=" + GetAxisFreeParameter(dsProgram.Tables("Program").Rows(looper).Item(2)) & ", then execute the next line"
                         ElseIf firstchar = "d" Then
                             dsProgram.Tables("Program").Rows(looper).Item(3) = "Decrement User Register " + Mid(dsProgram.Tables("Program").Rows(looper).Item(2), 2, 1) & " by " & Mid(dsProgram.Tables("Program").Rows(looper).Item(2), 3, Len(dsProgram.Tables("Program").Rows(looper).Item(2)))
                         ElseIf firstchar = "g" Then
@@ -1356,7 +1356,7 @@ Module SMC_COMM
     ''' For commands stored without an axis letter, only the command character is dropped. Examples:
     ''' "W100" gives "100" and "LADD120" gives "ADD120".
     ''' </summary>
-    Function GetParameter1(ByRef CommandLetter As String) As String
+    Function GetAxisFreeParameter(ByRef CommandLetter As String) As String
         Dim Temp As String = ""
         If Mid(CommandLetter, 2, 1) = "g" Then
             Temp = Right(CommandLetter, Len(CommandLetter) - 3)

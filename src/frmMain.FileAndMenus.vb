@@ -379,7 +379,7 @@ Err_Handler:
 
     End Sub
 
-    Private Sub cmdConnect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reconnect(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         Dim blResp As Boolean
 
@@ -446,7 +446,7 @@ Err_Handler:
     End Sub
 
     Private Sub mnuConnect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuConnect.Click
-        cmdConnect_Click(mnuConnect, New System.EventArgs())
+        Reconnect(mnuConnect, New System.EventArgs())
     End Sub
 
     Private Sub mnuDisconnect_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuDisconnect.Click

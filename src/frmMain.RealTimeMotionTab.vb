@@ -395,7 +395,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub cmdSoftSoft_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdStopSoft.Click
+    Private Sub cmdStopSoft_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdStopSoft.Click
         'Check that control program is running on the motor drive.
         If Connected = False Then
             NotConnectedMessage()

@@ -340,7 +340,7 @@ Partial Public Class frmMain
         TabControl1.Enabled = True
     End Sub
 
-    Private Sub cmdConnect_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdConnect.Click
+    Private Sub cmdConnect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdConnect.Click
 
         Call MouseHourglass()
 
